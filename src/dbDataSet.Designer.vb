@@ -608,4 +608,119 @@ Partial Public Class dbDataSet
         
     End Class
     
+    Private ReadOnly tableshuju As New shujuDataTable()
+
+    Public Sub New()
+        Me.Tables.Add(Me.tableshuju)
+    End Sub
+
+    Public ReadOnly Property shuju() As shujuDataTable
+        Get
+            Return Me.tableshuju
+        End Get
+    End Property
+
+    Partial Public Class qnbaseRow
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableqnbase = CType(Me.Table, qnbaseDataTable)
+        End Sub
+    End Class
+
+    Partial Public Class qnbaseDataTable
+        Inherits Global.System.Data.DataTable
+
+        Public Sub New()
+            MyBase.New("qnbase")
+        End Sub
+        Public ReadOnly Property Q1Column As Global.System.Data.DataColumn = Me.Columns.Add("Q1", GetType(String))
+        Public ReadOnly Property Q2Column As Global.System.Data.DataColumn = Me.Columns.Add("Q2", GetType(String))
+        Public ReadOnly Property Q3Column As Global.System.Data.DataColumn = Me.Columns.Add("Q3", GetType(String))
+        Public ReadOnly Property Q4Column As Global.System.Data.DataColumn = Me.Columns.Add("Q4", GetType(String))
+        Public ReadOnly Property Q5Column As Global.System.Data.DataColumn = Me.Columns.Add("Q5", GetType(String))
+        Public ReadOnly Property Q6Column As Global.System.Data.DataColumn = Me.Columns.Add("Q6", GetType(String))
+        Public ReadOnly Property Q7Column As Global.System.Data.DataColumn = Me.Columns.Add("Q7", GetType(String))
+        Public ReadOnly Property Q8Column As Global.System.Data.DataColumn = Me.Columns.Add("Q8", GetType(String))
+        Public ReadOnly Property Q9Column As Global.System.Data.DataColumn = Me.Columns.Add("Q9", GetType(String))
+        Public ReadOnly Property Q10Column As Global.System.Data.DataColumn = Me.Columns.Add("Q10", GetType(String))
+        Public ReadOnly Property Q11Column As Global.System.Data.DataColumn = Me.Columns.Add("Q11", GetType(String))
+        Public ReadOnly Property Q12Column As Global.System.Data.DataColumn = Me.Columns.Add("Q12", GetType(String))
+        Public ReadOnly Property Q13Column As Global.System.Data.DataColumn = Me.Columns.Add("Q13", GetType(String))
+        Public ReadOnly Property Q14Column As Global.System.Data.DataColumn = Me.Columns.Add("Q14", GetType(String))
+        Public ReadOnly Property Q15Column As Global.System.Data.DataColumn = Me.Columns.Add("Q15", GetType(String))
+        Public ReadOnly Property Q16Column As Global.System.Data.DataColumn = Me.Columns.Add("Q16", GetType(String))
+        Public ReadOnly Property Q24Column As Global.System.Data.DataColumn = Me.Columns.Add("Q24", GetType(String))
+        Public ReadOnly Property Q25Column As Global.System.Data.DataColumn = Me.Columns.Add("Q25", GetType(String))
+        Public ReadOnly Property Q26Column As Global.System.Data.DataColumn = Me.Columns.Add("Q26", GetType(String))
+        Public ReadOnly Property Q27Column As Global.System.Data.DataColumn = Me.Columns.Add("Q27", GetType(String))
+        Public ReadOnly Property Q28Column As Global.System.Data.DataColumn = Me.Columns.Add("Q28", GetType(String))
+        Public ReadOnly Property Q29Column As Global.System.Data.DataColumn = Me.Columns.Add("Q29", GetType(String))
+        Public ReadOnly Property Q30Column As Global.System.Data.DataColumn = Me.Columns.Add("Q30", GetType(String))
+        Public ReadOnly Property Q31Column As Global.System.Data.DataColumn = Me.Columns.Add("Q31", GetType(String))
+        Public ReadOnly Property Q32Column As Global.System.Data.DataColumn = Me.Columns.Add("Q32", GetType(String))
+        Public ReadOnly Property Q33Column As Global.System.Data.DataColumn = Me.Columns.Add("Q33", GetType(String))
+        Public ReadOnly Property Q34Column As Global.System.Data.DataColumn = Me.Columns.Add("Q34", GetType(String))
+        Public ReadOnly Property Q35Column As Global.System.Data.DataColumn = Me.Columns.Add("Q35", GetType(String))
+        Public ReadOnly Property Q36Column As Global.System.Data.DataColumn = Me.Columns.Add("Q36", GetType(String))
+        Public ReadOnly Property Q37Column As Global.System.Data.DataColumn = Me.Columns.Add("Q37", GetType(String))
+        Public ReadOnly Property Q38Column As Global.System.Data.DataColumn = Me.Columns.Add("Q38", GetType(String))
+        Public ReadOnly Property Q39Column As Global.System.Data.DataColumn = Me.Columns.Add("Q39", GetType(String))
+        Public ReadOnly Property Q40Column As Global.System.Data.DataColumn = Me.Columns.Add("Q40", GetType(String))
+        Public ReadOnly Property Q41Column As Global.System.Data.DataColumn = Me.Columns.Add("Q41", GetType(String))
+        Public ReadOnly Property Q42Column As Global.System.Data.DataColumn = Me.Columns.Add("Q42", GetType(String))
+        Public ReadOnly Property Q43Column As Global.System.Data.DataColumn = Me.Columns.Add("Q43", GetType(String))
+        Public ReadOnly Property Q44Column As Global.System.Data.DataColumn = Me.Columns.Add("Q44", GetType(String))
+        Public ReadOnly Property Q45Column As Global.System.Data.DataColumn = Me.Columns.Add("Q45", GetType(String))
+        Public ReadOnly Property Q46Column As Global.System.Data.DataColumn = Me.Columns.Add("Q46", GetType(String))
+        Public ReadOnly Property Q47Column As Global.System.Data.DataColumn = Me.Columns.Add("Q47", GetType(String))
+        Public ReadOnly Property Q48Column As Global.System.Data.DataColumn = Me.Columns.Add("Q48", GetType(String))
+        Public ReadOnly Property Q49Column As Global.System.Data.DataColumn = Me.Columns.Add("Q49", GetType(String))
+        Public ReadOnly Property Q50Column As Global.System.Data.DataColumn = Me.Columns.Add("Q50", GetType(String))
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New qnbaseRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(qnbaseRow)
+        End Function
+    End Class
+
+    ''' <summary>The draw records: Q0 序号, Q1 奖项, Q2 备注, Q3 时间, Q4 姓名 to Q11 年龄.</summary>
+    Partial Public Class shujuDataTable
+        Inherits Global.System.Data.DataTable
+
+        Public Sub New()
+            MyBase.New("shuju")
+            Me.Columns.Add("Q0", GetType(Integer))
+            For i As Integer = 1 To 11
+                Me.Columns.Add("Q" & i, If(i = 3, GetType(Date), GetType(String)))
+            Next
+        End Sub
+    End Class
 End Class
+
+Namespace dbDataSetTableAdapters
+
+    Partial Public Class shujuTableAdapter
+        Inherits Global.System.ComponentModel.Component
+
+        Public Property ClearBeforeFill As Boolean = True
+
+        ''' <summary>Fills the table with every shuju row in Q0 order.</summary>
+        Public Overridable Function Fill(ByVal dataTable As dbDataSet.shujuDataTable) As Integer
+            If Me.ClearBeforeFill Then
+                dataTable.Clear()
+            End If
+            Dim cn As New Global.System.Data.OleDb.OleDbConnection
+            cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./images/sys/db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+            cn.Open()
+            Try
+                Dim da As New Global.System.Data.OleDb.OleDbDataAdapter(New Global.System.Data.OleDb.OleDbCommand("select * from shuju order by Q0 asc", cn))
+                Return da.Fill(dataTable)
+            Finally
+                cn.Close()
+            End Try
+        End Function
+    End Class
+End Namespace
