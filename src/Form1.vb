@@ -349,20 +349,29 @@ Public Class Form1
         cndim.Close()
         cndim = Nothing
     End Sub
+    ' 用系统的浏览器打开网址。Mono 6.8 在 Linux 上把网址当作找不到的文件（Win32Exception），
+    ' 这时把网址交给 xdg-open。
+    Sub DaKai(ByVal url As String)
+        Try
+            System.Diagnostics.Process.Start(url)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", url)
+        End Try
+    End Sub
     Function DB_CnStr() As String
         DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./images/sys/db.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"
     End Function
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start("http://www.belmedex.example/about.htm")
+        DaKai("http://www.belmedex.example/about.htm")
     End Sub
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("http://www.belmedex.example/show.aspx?id=632")
+        DaKai("http://www.belmedex.example/show.aspx?id=632")
     End Sub
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
-        System.Diagnostics.Process.Start("http://cyvenex123.taobao.com/")
+        DaKai("http://cyvenex123.taobao.com/")
     End Sub
     Private Sub LinkLabel4_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
-        System.Diagnostics.Process.Start("http://www.belmedex.example/")
+        DaKai("http://www.belmedex.example/")
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If ZhuCeBool = False Then
@@ -424,6 +433,14 @@ Public Class Form1
     Dim bFormDragging As Boolean = False
     Dim oPointClicked As System.Drawing.Point
     Dim Pb_Boole As Boolean = False
+
+    ' 按下左键开始拖动无边框窗体，记下按下的位置。由 New 中的 AddHandler 挂上。
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            bFormDragging = True
+            oPointClicked = New Point(e.X, e.Y)
+        End If
+    End Sub
 
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If bFormDragging = True Then
@@ -556,7 +573,7 @@ Public Class Form1
         End Try
     End Sub
     Private Sub Label9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label9.Click
-        System.Diagnostics.Process.Start("http://www.belmedex.example/help.htm")
+        DaKai("http://www.belmedex.example/help.htm")
     End Sub
     Private Sub La_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles La.Click
         Form4.LTit.Text = "登录抽奖设置"
