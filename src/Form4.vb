@@ -14,7 +14,8 @@ Public Class Form4
             MsgBox("密码错误，请重新输入！")
         End If
     End Sub
-    Function MiMa() As String
+    ' 读出登录密码（Form7 修改密码时也用）。
+    Shared Function MiMa() As String
         Dim cndim As New OleDbConnection
         cndim.ConnectionString = DB_CnStr()
         cndim.Open()
@@ -28,7 +29,7 @@ Public Class Form4
         cndim.Close()
         cndim = Nothing
     End Function
-    Function DB_CnStr() As String
+    Shared Function DB_CnStr() As String
         DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./images/sys/db.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"
     End Function
 End Class
