@@ -168,5 +168,6 @@ Public Class Form1Tests
             Wait(100)
         End While
         Assert.Equal("http://www.belmedex.example/", File.ReadAllText(url).Trim())
+        Directory.Delete(dir, True)
     End Sub
 End Class
