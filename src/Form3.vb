@@ -57,21 +57,20 @@ Public Class Form3
         Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./images/sys/db.mdb" & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
     End Function
 
-    '抽奖屏幕的选择 Form1.ComboBox1.SelectedIndex（Form1 合并进来后改为 Return My.Forms.Form1.ComboBox1.SelectedIndex）
+    '抽奖屏幕的选择 Form1.ComboBox1.SelectedIndex
     Function ScreenIndex() As Integer
-        Return 0
+        Return My.Forms.Form1.ComboBox1.SelectedIndex
     End Function
 
-    '试用版：Form1.Label8 不以"-正式版"结尾（Form1 合并进来后 BanBen 改为 My.Forms.Form1.Label8.Text）
+    '试用版：Form1.Label8 不以"-正式版"结尾
     Function ShiYong() As Boolean
-        Dim BanBen As String = ""
-        Return Not BanBen.EndsWith("-正式版")
+        Return Not My.Forms.Form1.Label8.Text.EndsWith("-正式版")
     End Function
 
     '0 = Form1 所在的屏幕（Application.OpenForms(0) 是最先打开的 Form1），1 = 主屏幕，i+1 = Screen.AllScreens(i)
     Function PingMu() As Screen
         Dim i As Integer = ScreenIndex()
-        If i = 0 Then Return Screen.FromControl(Application.OpenForms(0))
+        If i <= 0 Then Return Screen.FromControl(Application.OpenForms(0))
         If i = 1 Then Return Screen.PrimaryScreen
         Return Screen.AllScreens(i - 1)
     End Function
