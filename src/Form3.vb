@@ -102,7 +102,9 @@ Public Class Form3
         If img IsNot Nothing Then mr = img.Size
         Dim b As New Bitmap(ShuZi(w, mr.Width), ShuZi(h, mr.Height))
         If img IsNot Nothing Then
-            Graphics.FromImage(b).DrawImage(img, 0, 0, b.Width, b.Height)
+            Using g As Graphics = Graphics.FromImage(b)
+                g.DrawImage(img, 0, 0, b.Width, b.Height)
+            End Using
             img.Dispose()
         End If
         Return b
@@ -148,7 +150,7 @@ Public Class Form3
         GDMusic = Q(17)
         ShouDong = (Q(106) = "0")
         ZhuanPan = (Q(107) = "1")
-        ZhuanShu = ShuZi(Q(15), 70) \ 10
+        ZhuanShu = ShuZi(Q(15), 70) \ 10 '旋转速度 q15：每一步（10 毫秒）转 q15/10 度
         If ZhuanShu < 1 Then ZhuanShu = 1
 
         '屏幕和大小：全屏运行，或者 q42×q43 放在屏幕中间
@@ -374,7 +376,6 @@ Public Class Form3
         If XJiaoDu = total Then
             Timer1.Enabled = False
             SJiaoDu = JJiaoDu
-            HuaTu(SJiaoDu)
             PlayFile(JiangMusic)
             Dim ShiJian As Date = Now
             JiLu(ShiJian)

@@ -43,6 +43,10 @@ Public Class Form3Tests
         Return GetType(Form3).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
 
+    Private Function Sound() As String
+        Return CType(Field("SoundPlayer"), Media.SoundPlayer).SoundLocation
+    End Function
+
     Private Function Turning() As Boolean
         Return CInt(Field("QiDongZhuangTai")) = 1
     End Function
@@ -68,10 +72,11 @@ Public Class Form3Tests
             g.FillRectangle(Brushes.Red, 45, 0, 10, 20)
         End Using
         mark.Save(Path.Combine(Application.StartupPath, "images/mark.png"))
-        Sql("update qnbase set Q3='images/mark.png', Q8='images/mark.png', Q107=?, Q57='0' where Q0=1", q107)
+        Sql("update qnbase set Q3='images/mark.png', Q8='images/mark.png', Q107=?, Q57='0', Q17='sound/roll.wav' where Q0=1", q107)
         Open()
         Click(f.AN1)
         Assert.True(Turning())
+        Assert.EndsWith("sound/roll.wav", Sound())
         Click(f.AN1)
         Draw()
         Assert.Equal(1L, Sql("select count(*) from shuju").Rows(0)(0))
@@ -85,6 +90,29 @@ Public Class Form3Tests
         Dim a = sense * angle * Math.PI / 180
         Assert.Equal(Color.Red.ToArgb(), pic.GetPixel(71 + CInt(40 * Math.Sin(a)), 71 - CInt(40 * Math.Cos(a))).ToArgb())
         Assert.Equal(0, pic.GetPixel(71, 31).A)
+        Assert.EndsWith("sound\zhong.wav", Sound())
+    End Sub
+
+    <Fact>
+    Public Sub Opening_lays_out_the_stored_settings()
+        Sql("update qnbase set Q13='0', Q20='幸运大转盘', Q127='0', Q128='1', Q4='200', Q5='200', Q6='50', Q7='60', " &
+            "Q57='0', Q59='120', Q60='40', Q61='500', Q62='30', Q108='sound/start.wav' where Q0=1")
+        Open()
+        Assert.Equal(Screen.PrimaryScreen.Bounds, f.Bounds)
+        Assert.Equal({"幸运大转盘", "True", "False"}, {f.BT1.Text, f.BT1.Visible.ToString(), f.BT2.Visible.ToString()})
+        Assert.Equal(New Rectangle(60, 50, 200, 200), f.ZP1.Bounds)
+        Assert.Equal(New Rectangle(30, 500, 120, 40), f.AN1.Bounds)
+        Assert.EndsWith("sound/start.wav", Sound())
+    End Sub
+
+    <Fact>
+    Public Sub By_probability_the_counts_weigh_and_stay()
+        Sql("update qnbase set Q16='按概率出奖' where Q0=1")
+        Sql("update jiangxiang set Q4=0, Q5=0")
+        Sql("update jiangxiang set Q4=1 where Q1='三等奖'")
+        Open()
+        Assert.Equal("三等奖", Draw())
+        Assert.Equal(1L, Sql("select Q4 from jiangxiang where Q1='三等奖'").Rows(0)(0))
     End Sub
 
     <Fact>
