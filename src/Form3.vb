@@ -76,6 +76,16 @@ Public Class Form3
         Return Screen.AllScreens(i - 1)
     End Function
 
+    Function DuBiao(ByVal sql As String) As DataTable
+        Dim Cn As New OleDbConnection
+        Cn.ConnectionString = DB_CnStr()
+        Cn.Open()
+        DuBiao = New DataTable
+        Dim da As New OleDbDataAdapter(New OleDbCommand(sql, Cn))
+        da.Fill(DuBiao)
+        Cn.Close()
+    End Function
+
     Function Q(ByVal n As Integer) As String
         Return SheZhi("Q" & n).ToString
     End Function
@@ -138,14 +148,7 @@ Public Class Form3
     Private Sub Form3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Randomize()
         SoundPlayer = New System.Media.SoundPlayer
-        Dim Cn As New OleDbConnection
-        Cn.ConnectionString = DB_CnStr()
-        Cn.Open()
-        Dim qn As New DataTable
-        Dim da As New OleDbDataAdapter(New OleDbCommand("select * from qnbase where Q0=1", Cn))
-        da.Fill(qn)
-        Cn.Close()
-        SheZhi = qn.Rows(0)
+        SheZhi = DuBiao("select * from qnbase where Q0=1").Rows(0)
         ChuJiangFangShi = Q(16)
         GDMusic = Q(17)
         ShouDong = (Q(106) = "0")
@@ -269,13 +272,7 @@ Public Class Form3
 
     '可以参与抽奖的奖项（按 Q0 的顺序，试用版只有前 3 个）：按实际奖品数出奖时 Q5 大于 0，按概率出奖时 Q4 大于 0
     Function KeYiJiang() As DataTable
-        Dim Cn As New OleDbConnection
-        Cn.ConnectionString = DB_CnStr()
-        Cn.Open()
-        Dim jx As New DataTable
-        Dim da As New OleDbDataAdapter(New OleDbCommand("select * from jiangxiang order by Q0", Cn))
-        da.Fill(jx)
-        Cn.Close()
+        Dim jx As DataTable = DuBiao("select * from jiangxiang order by Q0")
         If ShiYong() Then
             Do While jx.Rows.Count > 3
                 jx.Rows.RemoveAt(3)
