@@ -62,13 +62,7 @@ Partial Public Class Form3
 
         '输入行：标签 Q1（字体 Q2），输入框（字体 Q3）宽 Q6 高 Q7，上距 Q4，左距 Q5（空 = 输入框都从三分之一处开始）；
         '没有上距时接在上一行下面，隔 Q12
-        Dim Cn As New OleDbConnection
-        Cn.ConnectionString = DB_CnStr()
-        Cn.Open()
-        Dim sr As New DataTable
-        Dim da As New OleDbDataAdapter(New OleDbCommand("select * from shuru order by Q9 asc", Cn))
-        da.Fill(sr)
-        Cn.Close()
+        Dim sr As DataTable = DuBiao("select * from shuru order by Q9 asc")
         Dim y As Integer = If(Q(45) = "0", CYBT.Top + CYBT.PreferredHeight, 0) + 20
         For Each r As DataRow In sr.Rows
             '公式那一行不是要填的
