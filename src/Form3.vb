@@ -76,6 +76,16 @@ Public Class Form3
         Return Screen.AllScreens(i - 1)
     End Function
 
+    Function DuBiao(ByVal sql As String) As DataTable
+        Dim Cn As New OleDbConnection
+        Cn.ConnectionString = DB_CnStr()
+        Cn.Open()
+        DuBiao = New DataTable
+        Dim da As New OleDbDataAdapter(New OleDbCommand(sql, Cn))
+        da.Fill(DuBiao)
+        Cn.Close()
+    End Function
+
     Function Q(ByVal n As Integer) As String
         Return SheZhi("Q" & n).ToString
     End Function
@@ -102,7 +112,9 @@ Public Class Form3
         If img IsNot Nothing Then mr = img.Size
         Dim b As New Bitmap(ShuZi(w, mr.Width), ShuZi(h, mr.Height))
         If img IsNot Nothing Then
-            Graphics.FromImage(b).DrawImage(img, 0, 0, b.Width, b.Height)
+            Using g As Graphics = Graphics.FromImage(b)
+                g.DrawImage(img, 0, 0, b.Width, b.Height)
+            End Using
             img.Dispose()
         End If
         Return b
@@ -136,19 +148,12 @@ Public Class Form3
     Private Sub Form3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Randomize()
         SoundPlayer = New System.Media.SoundPlayer
-        Dim Cn As New OleDbConnection
-        Cn.ConnectionString = DB_CnStr()
-        Cn.Open()
-        Dim qn As New DataTable
-        Dim da As New OleDbDataAdapter(New OleDbCommand("select * from qnbase where Q0=1", Cn))
-        da.Fill(qn)
-        Cn.Close()
-        SheZhi = qn.Rows(0)
+        SheZhi = DuBiao("select * from qnbase where Q0=1").Rows(0)
         ChuJiangFangShi = Q(16)
         GDMusic = Q(17)
         ShouDong = (Q(106) = "0")
         ZhuanPan = (Q(107) = "1")
-        ZhuanShu = ShuZi(Q(15), 70) \ 10
+        ZhuanShu = ShuZi(Q(15), 70) \ 10 '旋转速度 q15：每一步（10 毫秒）转 q15/10 度
         If ZhuanShu < 1 Then ZhuanShu = 1
 
         '屏幕和大小：全屏运行，或者 q42×q43 放在屏幕中间
@@ -267,13 +272,7 @@ Public Class Form3
 
     '可以参与抽奖的奖项（按 Q0 的顺序，试用版只有前 3 个）：按实际奖品数出奖时 Q5 大于 0，按概率出奖时 Q4 大于 0
     Function KeYiJiang() As DataTable
-        Dim Cn As New OleDbConnection
-        Cn.ConnectionString = DB_CnStr()
-        Cn.Open()
-        Dim jx As New DataTable
-        Dim da As New OleDbDataAdapter(New OleDbCommand("select * from jiangxiang order by Q0", Cn))
-        da.Fill(jx)
-        Cn.Close()
+        Dim jx As DataTable = DuBiao("select * from jiangxiang order by Q0")
         If ShiYong() Then
             Do While jx.Rows.Count > 3
                 jx.Rows.RemoveAt(3)
@@ -374,7 +373,6 @@ Public Class Form3
         If XJiaoDu = total Then
             Timer1.Enabled = False
             SJiaoDu = JJiaoDu
-            HuaTu(SJiaoDu)
             PlayFile(JiangMusic)
             Dim ShiJian As Date = Now
             JiLu(ShiJian)
