@@ -18,11 +18,6 @@ Public Class Form1Tests
         Next
     End Sub
 
-    ''' <summary>Raises a control's protected On… method, as a mouse click on it does.</summary>
-    Private Shared Sub Fire(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     Private Shared Sub Click(ByVal c As Control)
         Fire(c, "OnClick", EventArgs.Empty)
     End Sub

@@ -27,7 +27,7 @@ Public Class Form3InputTests
     End Sub
 
     Private Sub Key(ByVal k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k)})
+        Fire(f, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
     ' Presses Enter and waits until the spin has written its record (or a while has passed).

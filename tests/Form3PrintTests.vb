@@ -35,7 +35,7 @@ Public Class Form3PrintTests
         Dim before = Jobs("all")
         f.Show()
         Assert.Empty(Modal(Sub()
-                               GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Enter)})
+                               Fire(f, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                Dim until = Now.AddSeconds(10)
                                While CLng(Sql("select count(*) from shuju").Rows(0)(0)) = 0 AndAlso Now < until
                                    Wait(10)

@@ -18,7 +18,7 @@ Public Class Form3PromptTests
     End Sub
 
     Private Sub Key(ByVal k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k)})
+        Fire(f, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
     Private Function Turning() As Boolean
@@ -46,7 +46,7 @@ Public Class Form3PromptTests
         Assert.Equal("一等奖", f.TSMC.Text)
         Key(Keys.Enter)
         Assert.False(Turning())
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(If(ok, f.TSQD, f.TSGB), {EventArgs.Empty})
+        Fire(If(ok, f.TSQD, f.TSGB), "OnClick", EventArgs.Empty)
         Assert.False(f.TS1.Visible)
         Key(Keys.Enter)
         Assert.True(Turning())

@@ -28,15 +28,15 @@ Public Class Form3Tests
     End Sub
 
     Private Sub Key(ByVal k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k)})
+        Fire(f, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
     Private Sub Press(ByVal c As Char)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyPressEventArgs(c)})
+        Fire(f, "OnKeyPress", New KeyPressEventArgs(c))
     End Sub
 
     Private Sub Click(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Fire(c, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Function Field(ByVal name As String) As Object

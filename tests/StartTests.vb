@@ -32,11 +32,11 @@ Public Class StartTests
     Public Sub The_draw_button_opens_the_draw_screen_that_draws_among_the_first_three_in_the_trial()
         Dim main = 全能转盘抽奖.My.MyProject.Forms.Form1
         main.Show()
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.Pb, {EventArgs.Empty})
+        Fire(main.Pb, "OnClick", EventArgs.Empty)
         Dim f = DrawScreen(0)
         Assert.NotNull(f)
         For i = 1 To 6
-            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Enter)})
+            Fire(f, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             Dim until = Now.AddSeconds(10)
             While Sql("select count(*) from shuju").Rows(0)(0) < i AndAlso Now < until
                 Wait(20)

@@ -56,6 +56,11 @@ Module Ui
         Return shown
     End Function
 
+    ''' <summary>Raises a control's protected On… method (OnClick, OnKeyDown …), as a click or a key does.</summary>
+    Public Sub Fire(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     Public Iterator Function All(ByVal parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
             Yield c
