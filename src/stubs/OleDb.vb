@@ -97,31 +97,44 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ' Jet lets a program write while one of its readers is still open (Form2's ShowPrint and ShowJXGL
+    ' do); an open SQLite reader would keep the file locked against that write. So the rows are
+    ' read at once and the SQLite reader closed.
     Public Class OleDbDataReader
-        Private ReadOnly inner As SqliteDataReader
+        Private ReadOnly rows As New List(Of Object())
+        Private ReadOnly names As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
+        Private at As Integer = -1
 
         Friend Sub New(ByVal reader As SqliteDataReader)
-            inner = reader
+            For i = reader.FieldCount - 1 To 0 Step -1
+                names(reader.GetName(i)) = i
+            Next
+            While reader.Read()
+                Dim row(reader.FieldCount - 1) As Object
+                reader.GetValues(row)
+                rows.Add(row)
+            End While
+            reader.Close()
         End Sub
 
         Public Function Read() As Boolean
-            Return inner.Read()
+            at += 1
+            Return at < rows.Count
         End Function
 
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
-                Return inner(name)
+                Return rows(at)(names(name))
             End Get
         End Property
 
         Default Public ReadOnly Property Item(ByVal i As Integer) As Object
             Get
-                Return inner(i)
+                Return rows(at)(i)
             End Get
         End Property
 
         Public Sub Close()
-            inner.Close()
         End Sub
     End Class
 
