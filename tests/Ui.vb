@@ -31,7 +31,8 @@ Module Ui
 
     ''' <summary>
     ''' Runs action; each modal window it opens is handed to answer, or closed, and its text kept
-    ''' (a message box's message, else the window's title).
+    ''' (a message box's message, else the window's title). answer runs after the tick, so a window
+    ''' that it opens in turn is seen and closed too.
     ''' </summary>
     Public Function Modal(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim shown As New List(Of String)
@@ -42,7 +43,7 @@ Module Ui
                                    If f.Modal AndAlso f.Visible AndAlso seen.Add(f) Then
                                        Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                        shown.Add(If(msg Is Nothing, f.Text, CStr(msg.GetValue(f))))
-                                       If answer Is Nothing Then f.Close() Else answer(f)
+                                       If answer Is Nothing Then f.Close() Else f.BeginInvoke(answer, f)
                                    End If
                                Next
                            End Sub
