@@ -41,11 +41,6 @@ Public Class Form2Tests
                              End Sub)
     End Function
 
-    ''' <summary>Raises a control's event as Windows does (OnClick, OnMouseDown, OnKeyUp …).</summary>
-    Private Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     Private Function Temp(ByVal name As String) As String
         Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
@@ -150,10 +145,10 @@ Public Class Form2Tests
         File.Copy(Path.Combine(Application.StartupPath, "sound/zhong.wav"), Path.Combine(Application.StartupPath, "sound/ding.wav"), True)
         f.JXAdd.PerformClick()
         Pick(Sub() CType(Box("JX3", 1), Button).PerformClick(), Path.Combine(Application.StartupPath, "sound/ding.wav"))
-        Pick(Sub() Raise(Box("JX11", 1), "OnClick", EventArgs.Empty), Path.Combine(Application.StartupPath, "images/sys/a1.png"))
+        Pick(Sub() Fire(Box("JX11", 1), "OnClick", EventArgs.Empty), Path.Combine(Application.StartupPath, "images/sys/a1.png"))
         Assert.Equal({"sound/ding.wav", "images/sys/a1.png"}, Sql("select Q3,Q11 from jiangxiang").Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
         Assert.NotNull(Box("JX11", 1).BackgroundImage)
-        Raise(Box("JX1", 1), "OnKeyUp", New KeyEventArgs(Keys.F10))
+        Fire(Box("JX1", 1), "OnKeyUp", New KeyEventArgs(Keys.F10))
         Assert.True(f.Panel3.Visible)
         f.ComboBox1.SelectedIndex = 1
         f.ComboBox2.SelectedItem = "a"
@@ -200,24 +195,24 @@ Public Class Form2Tests
         Reopen()
         Assert.NotNull(f.B3.Image)
         Assert.Equal({red, 0}, Preview())
-        Raise(Box("JX2", 1), "OnGotFocus", EventArgs.Empty)
+        Fire(Box("JX2", 1), "OnGotFocus", EventArgs.Empty)
         Assert.Equal({0, red}, Preview())
     End Sub
 
     <Fact>
     Public Sub The_window_is_dragged_minimised_and_closed()
         Dim at = f.Location
-        Raise(f, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
-        Raise(f, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 30, 40, 0))
+        Fire(f, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+        Fire(f, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 30, 40, 0))
         Assert.Equal(New Point(at.X + 20, at.Y + 30), f.Location)
-        Raise(f, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 30, 40, 0))
-        Raise(f, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 80, 80, 0))
+        Fire(f, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 30, 40, 0))
+        Fire(f, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 80, 80, 0))
         Assert.Equal(New Point(at.X + 20, at.Y + 30), f.Location)
-        Raise(f.ZuiXiaoHua, "OnClick", EventArgs.Empty)
+        Fire(f.ZuiXiaoHua, "OnClick", EventArgs.Empty)
         ' Xvfb has no window manager to iconify the window, so Mono's WindowState reads Normal there; the state
         ' the program asked for is Mono's Form.window_state.
         Assert.Equal(FormWindowState.Minimized, GetType(Form).GetField("window_state", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-        Raise(f.GuanBi, "OnClick", EventArgs.Empty)
+        Fire(f.GuanBi, "OnClick", EventArgs.Empty)
         Assert.True(f.IsDisposed)
     End Sub
 End Class
