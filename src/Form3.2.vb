@@ -71,6 +71,7 @@ Partial Public Class Form3
             bq.Font = New Font("宋体", 20, FontStyle.Regular, GraphicsUnit.Point, 134)
             ZiTi(r("Q2").ToString, bq)
             Dim k As New TextBox With {.Name = "SR" & r("Q0").ToString, .Tag = r}
+            AddHandler k.KeyDown, AddressOf CYEsc
             k.Font = New Font("宋体", 20, FontStyle.Regular, GraphicsUnit.Point, 134)
             ZiTi(r("Q3").ToString, k)
             k.AutoSize = Not IsNumeric(r("Q7").ToString)
@@ -160,6 +161,11 @@ Partial Public Class Form3
         rd.Close()
         Cn.Close()
     End Function
+
+    '框里的 Esc 交给抽奖界面（退出）；回车、空格还是框里的字
+    Private Sub CYEsc(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then Form3_KeyDown(sender, e)
+    End Sub
 
     Private Sub CYGB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CYGB.Click
         GuanBi()

@@ -4,7 +4,7 @@ Public Class Form5
 
     Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.ShujuTableAdapter.Fill(Me.DbDataSet.shuju)
+        TianChong()
         ' The end is tomorrow, so records drawn today fall inside the default range.
         D3a.Value = DateAdd(DateInterval.Month, -3, Now)
         D3b.Value = DateAdd(DateInterval.Day, 1, Now)
@@ -28,9 +28,17 @@ Public Class Form5
         Cmd.ExecuteNonQuery()
         Cn.Close()
         Cn = Nothing
-        Me.ShujuTableAdapter.Fill(Me.DbDataSet.shuju)
+        TianChong()
         MsgBox("数据已清空")
 
+    End Sub
+    ' Mono's grid takes no rows from a Fill while it is bound (it starts a new row instead): fill it unbound,
+    ' then show again what it showed.
+    Sub TianChong()
+        Dim shown As Object = DataGridView1.DataSource
+        DataGridView1.DataSource = Nothing
+        Me.ShujuTableAdapter.Fill(Me.DbDataSet.shuju)
+        DataGridView1.DataSource = shown
     End Sub
     Public Function DB_CnStr() As String
         Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./images/sys/db.mdb" & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"

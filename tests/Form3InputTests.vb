@@ -82,6 +82,24 @@ Public Class Form3InputTests
     End Sub
 
     <Fact>
+    Public Sub A_name_differing_only_in_case_is_a_repeat()
+        Sql("update shuju set Q4='zhangsan'")
+        Open()
+        Assert.Equal({"姓名已经参加过抽奖了！"}, Submit("ZhangSan", "13800138000", "110101900101123", "新"))
+    End Sub
+
+    <Fact>
+    Public Sub Esc_in_a_box_leaves_the_screen_and_Enter_stays_in_the_box()
+        Open()
+        Dim box = f.CY0.Controls("SR1")
+        box.Text = "张三"
+        Fire(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("张三", box.Text)
+        Fire(box, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub Repeats_are_allowed_where_ticked_and_the_draws_run_out()
         Sql("update qnbase set Q33='2', Q63='0', Q105='0', Q30='0', Q31='0', Q104='0' where Q0=1")
         Open()

@@ -19,10 +19,9 @@ Public Class Form5Tests
         f.Close()
     End Sub
 
-    ' The records the grid shows: the table it is bound to (Mono's grid keeps an extra new row in its list).
+    ' The prizes of the rows the grid shows, its new row left out.
     Private Function Prizes() As String()
-        Dim shown = If(TryCast(f.DataGridView1.DataSource, DataTable), f.DbDataSet.shuju)
-        Return shown.Rows.Cast(Of DataRow).Where(Function(r) r.RowState <> DataRowState.Detached).Select(Function(r) CStr(r(1))).ToArray()
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
     End Function
 
     <Fact>
@@ -73,5 +72,8 @@ Public Class Form5Tests
         Assert.StartsWith("序号,奖项,备注,时间,姓名,手机号,身份证号,", lines(0))
         Assert.Contains(",'110101199001011234,", lines(1))
         Assert.Equal({"一等奖", "三等奖"}, lines.Skip(1).Take(2).Select(Function(l) l.Split(","c)(1)).ToArray())
+        ' One line a record, then the grid's new row as commas alone.
+        Assert.Equal(4, lines.Length)
+        Assert.Equal("", lines(3).Replace(",", ""))
     End Sub
 End Class
