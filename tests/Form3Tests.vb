@@ -12,8 +12,8 @@ Public Class Form3Tests
         FreshDb()
         ' One turn at 36 degrees a step: a spin takes a few ticks.
         Sql("update qnbase set Q14='1', Q15='360' where Q0=1")
-        ' 三等奖 is nearly never drawn by chance; 四等奖 would nearly always be, were it not the trial.
-        For Each p In {({"一等奖", 90, 1000, "a"}), ({"二等奖", 180, 1000, "b"}), ({"三等奖", 270, 1, "c"}), ({"四等奖", 45, 100000, "d"})}
+        ' 三等奖 has none left until a test stocks it; 四等奖 would nearly always be drawn, were it not the trial.
+        For Each p In {({"一等奖", 90, 1000, "a"}), ({"二等奖", 180, 1000, "b"}), ({"三等奖", 270, 0, "c"}), ({"四等奖", 45, 100000, "d"})}
             Sql("insert into jiangxiang(Q1,Q2,Q3,Q4,Q5,Q7) values(?,?,'sound\zhong.wav',?,?,?)", p(0), p(1), p(2), p(2), p(3))
         Next
     End Sub
@@ -124,6 +124,7 @@ Public Class Form3Tests
             won.Add(Draw())
         Next
         Assert.DoesNotContain("四等奖", won)
+        Sql("update jiangxiang set Q4=1, Q5=1 where Q1='三等奖'")
         Press("c"c)
         Assert.Equal("三等奖", Draw())
         Assert.Equal(0L, Sql("select Q5 from jiangxiang where Q1='三等奖'").Rows(0)(0))
