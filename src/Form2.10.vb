@@ -17,13 +17,12 @@ Partial Public Class Form2
             Dim msg As String = SR5f.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 ' CType rounds to the nearest Integer, with halves going to even: "12.6" becomes
                 ' "13", "2.5" becomes "2" and "1e3" becomes "1000". A number outside the Integer
-                ' range passes IsNumeric but makes this conversion throw OverflowException, and
-                ' then no UPDATE runs.
+                ' range fails ZhengShu and is cleared like text.
                 msg = CStr(CType(msg, Integer))
             End If
             ' Assigning Text raises TextChanged again when the cleaned value differs. The nested
@@ -56,7 +55,7 @@ Partial Public Class Form2
             Dim msg As String = SR1g.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -80,7 +79,7 @@ Partial Public Class Form2
             Dim msg As String = SR2g.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -104,7 +103,7 @@ Partial Public Class Form2
             Dim msg As String = SR3g.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -128,7 +127,7 @@ Partial Public Class Form2
             Dim msg As String = SR4g.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -152,7 +151,7 @@ Partial Public Class Form2
             Dim msg As String = SR5g.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -179,7 +178,7 @@ Partial Public Class Form2
             Dim msg As String = SR1h.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -203,7 +202,7 @@ Partial Public Class Form2
             Dim msg As String = SR2h.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -227,7 +226,7 @@ Partial Public Class Form2
             Dim msg As String = SR3h.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -251,7 +250,7 @@ Partial Public Class Form2
             Dim msg As String = SR4h.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -275,7 +274,7 @@ Partial Public Class Form2
             Dim msg As String = SR5h.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -302,7 +301,7 @@ Partial Public Class Form2
             Dim msg As String = SR1i.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -326,7 +325,7 @@ Partial Public Class Form2
             Dim msg As String = SR2i.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -350,7 +349,7 @@ Partial Public Class Form2
             Dim msg As String = SR3i.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -374,7 +373,7 @@ Partial Public Class Form2
             Dim msg As String = SR4i.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -398,7 +397,7 @@ Partial Public Class Form2
             Dim msg As String = SR5i.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -425,7 +424,7 @@ Partial Public Class Form2
             Dim msg As String = SR1j.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -449,7 +448,7 @@ Partial Public Class Form2
             Dim msg As String = SR2j.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -473,7 +472,7 @@ Partial Public Class Form2
             Dim msg As String = SR3j.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -497,7 +496,7 @@ Partial Public Class Form2
             Dim msg As String = SR4j.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -521,7 +520,7 @@ Partial Public Class Form2
             Dim msg As String = SR5j.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -606,7 +605,7 @@ Partial Public Class Form2
             Dim msg As String = T47.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -633,7 +632,7 @@ Partial Public Class Form2
             Dim msg As String = T48.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -717,7 +716,7 @@ Partial Public Class Form2
             Dim msg As String = T50.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -744,7 +743,7 @@ Partial Public Class Form2
             Dim msg As String = T51.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))
@@ -771,7 +770,7 @@ Partial Public Class Form2
             Dim msg As String = T53.Text
             If IsDBNull(msg) Then
                 msg = ""
-            ElseIf IsNumeric(msg) = False Then
+            ElseIf ZhengShu(msg) = False Then
                 msg = ""
             Else
                 msg = CStr(CType(msg, Integer))

@@ -27,10 +27,10 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     ' CInt rounds halves to even, so "2.5" becomes "2" and "3.5" becomes "4", and
-                    ' "1e3" passes IsNumeric and becomes "1000". Text outside the Integer range
-                    ' makes CInt throw, and nothing in this handler catches it.
+                    ' "1e3" passes ZhengShu and becomes "1000". Text outside the Integer range
+                    ' fails ZhengShu and is cleared.
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -68,7 +68,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -98,7 +98,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -245,7 +245,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -272,7 +272,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -299,7 +299,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -326,7 +326,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -388,10 +388,9 @@ Partial Public Class Form2
             ' below hides the error and q64 keeps its old value.
             T64.Font = FontDialog1.Font
             T64.ForeColor = FontDialog1.Color
-            ' The stored color is the text inside "Color [...]". That is a name such as "Red" for
-            ' known colors, or "A=255, R=1, G=2, B=3" for others. The second form holds commas
-            ' itself, so the number of fields in q64 depends on which kind of color was picked.
-            Dim str64 As String = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+            ' The stored color is its HTML form: a name such as "Red" for known colors, or
+            ' "#010203" for others, so q64 always has the same number of fields.
+            Dim str64 As String = ColorTranslator.ToHtml(FontDialog1.Color)
             ' Font.ToString gives "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
             ' GdiVerticalFont=False]". Mid drops the outer brackets, and each comma piece below
             ' keeps only the text after "=", so "Font: Name=Arial" yields "Arial".
@@ -447,7 +446,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -474,7 +473,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -542,7 +541,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -569,7 +568,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -596,7 +595,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""
@@ -623,7 +622,7 @@ Partial Public Class Form2
             If IsDBNull(numtxt) Then
                 numtxt = ""
             Else
-                If IsNumeric(numtxt) Then
+                If ZhengShu(numtxt) Then
                     numtxt = CInt(numtxt)
                 Else
                     numtxt = ""

@@ -42,12 +42,12 @@ Partial Public Class Form2
             T = ""
         Else
             ' Any text that is not numeric, including a half-typed entry, is cleared at once.
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 ' CInt rounds to the nearest whole number with ties to even, so "2.5" becomes "2"
-                ' and "3.5" becomes "4". A value outside the Integer range throws
-                ' OverflowException, which is not caught here.
+                ' and "3.5" becomes "4". A value outside the Integer range fails ZhengShu above
+                ' and is cleared.
                 T = CStr(CInt(T))
             End If
         End If
@@ -77,7 +77,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -105,7 +105,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -133,7 +133,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -269,7 +269,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -297,7 +297,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -325,7 +325,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -353,7 +353,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -425,9 +425,8 @@ Partial Public Class Form2
             T90.Font = FontDialog1.Font
             T90.ForeColor = FontDialog1.Color
             ' A named colour becomes just its name, such as "Red". An unnamed colour becomes
-            ' "A=255, R=10, G=20, B=30", which carries its own commas, so the number of fields in
-            ' the stored string depends on which kind of colour was picked.
-            s1 = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+            ' "#0A141E", so the stored string always has the same fields.
+            s1 = ColorTranslator.ToHtml(FontDialog1.Color)
             Dim A(), B() As Object
             Dim ia As Object
             ' Font.ToString has the form "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
@@ -489,7 +488,7 @@ Partial Public Class Form2
             mycn.Open()
             T94.Font = FontDialog1.Font
             T94.ForeColor = FontDialog1.Color
-            s1 = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+            s1 = ColorTranslator.ToHtml(FontDialog1.Color)
             Dim A(), B() As Object
             Dim ia As Object
             A = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
@@ -542,7 +541,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -570,7 +569,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -622,7 +621,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -650,7 +649,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -702,7 +701,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))
@@ -730,7 +729,7 @@ Partial Public Class Form2
         If IsDBNull(T) Then
             T = ""
         Else
-            If Not IsNumeric(T) Then
+            If Not ZhengShu(T) Then
                 T = ""
             Else
                 T = CStr(CInt(T))

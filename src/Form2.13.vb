@@ -22,9 +22,8 @@ Partial Public Class Form2
             Else
                 ' Text that is not numeric, including an empty box, is stored as an empty string.
                 ' Numeric text is rounded to an Integer, so "12.6" becomes "13" and "2.5" becomes
-                ' "2". A number outside the Integer range makes CInt throw, and this handler does
-                ' not catch it.
-                If Not IsNumeric(TextTemp) Then
+                ' "2". A number outside the Integer range counts as not numeric.
+                If Not ZhengShu(TextTemp) Then
                     TextTemp = ""
                 Else
                     TextTemp = CInt(TextTemp)
@@ -56,7 +55,7 @@ Partial Public Class Form2
             If (IsDBNull(TextTemp)) Then
                 TextTemp = ""
             Else
-                If Not IsNumeric(TextTemp) Then
+                If Not ZhengShu(TextTemp) Then
                     TextTemp = ""
                 Else
                     TextTemp = CInt(TextTemp)
@@ -312,7 +311,7 @@ Partial Public Class Form2
             If (IsDBNull(TextTemp)) Then
                 TextTemp = ""
             Else
-                If Not IsNumeric(TextTemp) Then
+                If Not ZhengShu(TextTemp) Then
                     TextTemp = ""
                 Else
                     TextTemp = CInt(TextTemp)
@@ -336,7 +335,7 @@ Partial Public Class Form2
             If (IsDBNull(TextTemp)) Then
                 TextTemp = ""
             Else
-                If Not IsNumeric(TextTemp) Then
+                If Not ZhengShu(TextTemp) Then
                     TextTemp = ""
                 Else
                     TextTemp = CInt(TextTemp)
@@ -360,7 +359,7 @@ Partial Public Class Form2
             If (IsDBNull(TextTemp)) Then
                 TextTemp = ""
             Else
-                If Not IsNumeric(TextTemp) Then
+                If Not ZhengShu(TextTemp) Then
                     TextTemp = ""
                 Else
                     TextTemp = CInt(TextTemp)
@@ -389,7 +388,7 @@ Partial Public Class Form2
                 If TextTemp = "c" Then
                     TextTemp = "c"
                 Else
-                    If Not IsNumeric(TextTemp) Then
+                    If Not ZhengShu(TextTemp) Then
                         TextTemp = ""
                     Else
                         TextTemp = CInt(TextTemp)

@@ -109,9 +109,9 @@ Partial Public Class Form2
             ptstr = ""
         Else
             ' Non-numeric text, including empty text, is stored as an empty string. Numeric text
-            ' is rounded by CInt, so "2.6" becomes "3". Values beyond the Integer range make CInt
-            ' throw.
-            If IsNumeric(ptstr) = False Then
+            ' is rounded by CInt, so "2.6" becomes "3". Values beyond the Integer range count as
+            ' not numeric.
+            If ZhengShu(ptstr) = False Then
                 ptstr = ""
             Else
                 ptstr = CInt(ptstr)
@@ -251,9 +251,9 @@ Partial Public Class Form2
         pt.Font = FontDialog1.Font
         pt.ForeColor = FontDialog1.Color
 
-        ' A named colour gives "Red". An unnamed one gives "A=255, R=10, G=20, B=30", which holds
-        ' commas itself, so the number of fields before the font name varies.
-        PT_ColorStr = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' A named colour gives "Red". An unnamed one gives "#0A141E", so the font name is always
+        ' the second field.
+        PT_ColorStr = ColorTranslator.ToHtml(FontDialog1.Color)
         ' A font prints like "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
         ' GdiVerticalFont=False]". Dropping the first and last characters and splitting on commas
         ' leaves five "key=value" parts, and only the value of each part is kept.

@@ -163,7 +163,7 @@ Partial Public Class Form2
                 num = 0
                 sender.text = 0
             Else
-                If Not IsNumeric(sender.text) Then
+                If Not ZhengShu(sender.text) Then
                     num = 0
                     sender.text = 0
                 ElseIf sender.text < 0 Then
@@ -197,7 +197,7 @@ Partial Public Class Form2
                 num = 0
                 sender.text = 0
             Else
-                If Not IsNumeric(sender.text) Then
+                If Not ZhengShu(sender.text) Then
                     num = 0
                     sender.text = 0
                 Else

@@ -31,11 +31,11 @@ Partial Public Class Form2
                 N = 0
                 sender.text = 0
             Else
-                If Not IsNumeric(sender.text) Then
+                If Not ZhengShu(sender.text) Then
                     N = 0
                     sender.text = 0
                 Else
-                    ' CInt rounds, so "3.7" becomes 4, and values beyond Integer range throw.
+                    ' CInt rounds, so "3.7" becomes 4; values beyond Integer range fail ZhengShu.
                     N = CInt(sender.text) : sender.text = CInt(sender.text)
                 End If
             End If

@@ -294,6 +294,15 @@ Partial Public Class Form2
         Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./images/sys/db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
     End Function
 
+    ''' <summary>
+    ''' IsNumeric for the boxes that hold whole numbers: a number that rounds outside the Integer
+    ''' range counts as not numeric, so the handlers clean it as they clean text instead of CInt
+    ''' throwing.
+    ''' </summary>
+    Function ZhengShu(ByVal s As Object) As Boolean
+        Return IsNumeric(s) AndAlso CDbl(s) > -2147483648.5 AndAlso CDbl(s) < 2147483647.5
+    End Function
+
 
     ''' <summary>
     ''' Writes NameStr into column IdStr of the qnbase row with Q0 = IdInt. Only the value and key
@@ -405,7 +414,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     ' CInt rounds half to even, so "2.5" is saved as 2 and "3.5" as 4. Non-numeric
                     ' text becomes "".
                     s1 = CInt(s1)
@@ -437,7 +446,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""
@@ -465,7 +474,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""
@@ -492,7 +501,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""
@@ -519,7 +528,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""
@@ -547,7 +556,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""
@@ -574,7 +583,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""
@@ -601,7 +610,7 @@ Partial Public Class Form2
             If IsDBNull(s1) Then
                 s1 = ""
             Else
-                If IsNumeric(s1) Then
+                If ZhengShu(s1) Then
                     s1 = CInt(s1)
                 Else
                     s1 = ""

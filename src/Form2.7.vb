@@ -23,7 +23,7 @@ Partial Public Class Form2
 				TX = 4
 				T14.Text = 4
 			Else
-				If IsNumeric(T14.Text) = False Then
+				If ZhengShu(T14.Text) = False Then
 					TX = 4
 					T14.Text = 4
 				Else
@@ -61,7 +61,7 @@ Partial Public Class Form2
 				TX = 70
 				T15.Text = 70
 			Else
-				If IsNumeric(T15.Text) = False Then
+				If ZhengShu(T15.Text) = False Then
 					TX = 70
 					T15.Text = 70
 				Else
@@ -231,9 +231,9 @@ Partial Public Class Form2
 			B21.ForeColor = FontDialog1.Color
 			Dim strFont As String
 			Dim LeftFont() As Object
-			' A named colour such as "Color [Red]" is stored as "Red". It is the first field of
-			' the saved string.
-			strFont = Replace(Replace(FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+			' A named colour is stored as its name, "Red", another as "#0A141E". It is the first
+			' field of the saved string.
+			strFont = ColorTranslator.ToHtml(FontDialog1.Color)
 			' Font.ToString gives "[Font: Name=..., Size=..., Units=..., GdiCharSet=...,
 			' GdiVerticalFont=...]". Mid drops the brackets, and each comma-separated part keeps
 			' only its value after "=".
@@ -306,7 +306,7 @@ Partial Public Class Form2
 			Else
 				' Non-numeric or empty input is saved as an empty string rather than a default
 				' number.
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = ""
 				Else
 					' CInt rounds halves to even, so "2.5" becomes 2 and "3.5" becomes 4.
@@ -333,7 +333,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = ""
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = ""
 				Else
 					TX = CInt(TX)
@@ -379,7 +379,7 @@ Partial Public Class Form2
 			B26.ForeColor = FontDialog1.Color
 			Dim strFont As String
 			Dim LeftFont() As Object
-			strFont = Replace(Replace(FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+			strFont = ColorTranslator.ToHtml(FontDialog1.Color)
 			' Same layout as the q21 font string: colour, parsed font fields, then the four style
 			' flags.
 			LeftFont = Split(Mid(FontDialog1.Font.ToString(), 2, Len(FontDialog1.Font.ToString()) - 2), ",")
@@ -431,7 +431,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = ""
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = ""
 				Else
 					TX = CInt(TX)
@@ -457,7 +457,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = ""
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = ""
 				Else
 					TX = CInt(TX)
@@ -613,7 +613,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = 1
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = 1
 				Else
 					' Each fallback equals the row number (SR1b gives 1 … SR4b gives 4).
@@ -644,7 +644,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = 2
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = 2
 				Else
 					If CDbl(TX) < 0 Then
@@ -674,7 +674,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = 3
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = 3
 				Else
 					If CDbl(TX) < 0 Then
@@ -705,7 +705,7 @@ Partial Public Class Form2
 			If IsDBNull(TX) = True Then
 				TX = 4
 			Else
-				If IsNumeric(TX) = False Then
+				If ZhengShu(TX) = False Then
 					TX = 4
 				Else
 					If CDbl(TX) < 0 Then

@@ -220,7 +220,7 @@ Partial Public Class Form2
                 ' so it stops there.
                 T33.Text = 1
 
-            ElseIf (Not (IsNumeric(T33.Text))) Then
+            ElseIf (Not (ZhengShu(T33.Text))) Then
                 isTeShu = 1
                 T33.Text = 1
             ElseIf (CDbl(T33.Text) < 0) Then
@@ -229,8 +229,8 @@ Partial Public Class Form2
             Else
                 ' Rounding uses banker's rounding: "2.5" gives 2, "3.5" gives 4, "0.4" gives 0, so
                 ' zero is accepted while negatives are not. Because this runs per keystroke,
-                ' typing "12." is cut back to "12". Text beyond the Integer range passes the
-                ' checks above and makes this conversion throw.
+                ' typing "12." is cut back to "12". Text beyond the Integer range fails ZhengShu
+                ' above and becomes 1.
                 isTeShu = CType(T33.Text, Integer)
                 T33.Text = CType(T33.Text, Integer)
             End If
@@ -327,7 +327,7 @@ Partial Public Class Form2
                 isTeShu = 5
                 T37.Text = 5
 
-            ElseIf (Not (IsNumeric(T37.Text))) Then
+            ElseIf (Not (ZhengShu(T37.Text))) Then
                 isTeShu = 5
                 T37.Text = 5
             ElseIf (CDbl(T37.Text) < 0) Then
@@ -360,7 +360,7 @@ Partial Public Class Form2
             isTeShu = T38.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = ""
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = ""
             Else
                 ' The rounded Integer is assigned back into a String, so the column receives its
@@ -390,7 +390,7 @@ Partial Public Class Form2
             isTeShu = T39.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = ""
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = ""
             Else
                 isTeShu = CType(isTeShu, Integer)
@@ -417,7 +417,7 @@ Partial Public Class Form2
             isTeShu = T40.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = ""
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = ""
             Else
                 isTeShu = CType(isTeShu, Integer)
@@ -444,7 +444,7 @@ Partial Public Class Form2
             isTeShu = T41.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = ""
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = ""
             Else
                 isTeShu = CType(isTeShu, Integer)
@@ -471,7 +471,7 @@ Partial Public Class Form2
             isTeShu = T42.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = ""
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = ""
             Else
                 isTeShu = CType(isTeShu, Integer)
@@ -498,7 +498,7 @@ Partial Public Class Form2
             isTeShu = T43.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = ""
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = ""
             Else
                 isTeShu = CType(isTeShu, Integer)
@@ -568,7 +568,7 @@ Partial Public Class Form2
             isTeShu = SR5b.Text
             If (IsDBNull(isTeShu)) Then
                 isTeShu = 5
-            ElseIf (Not (IsNumeric(isTeShu))) Then
+            ElseIf (Not (ZhengShu(isTeShu))) Then
                 isTeShu = 5
             ElseIf (CDbl(isTeShu) < 0) Then
                 isTeShu = 5
@@ -647,10 +647,9 @@ Partial Public Class Form2
             cn.Open()
             SR1d.Font = FontDialog1.Font
             SR1d.ForeColor = FontDialog1.Color
-            ' The colour comes first. A named colour leaves just its name, e.g. "Color [Red]"
-            ' becomes "Red". An unnamed one leaves "A=255, R=10, G=20, B=30", which carries commas
-            ' of its own.
-            isTeShu_s = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+            ' The colour comes first, in HTML form: a named colour gives its name, "Red", an
+            ' unnamed one "#0A141E", so no comma of its own shifts the fields.
+            isTeShu_s = ColorTranslator.ToHtml(FontDialog1.Color)
 
             ' Font.ToString has the form "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
             ' GdiVerticalFont=False]". Mid drops the outer brackets, the split gives five
@@ -720,7 +719,7 @@ Partial Public Class Form2
             cn.Open()
             SR2d.Font = FontDialog1.Font
             SR2d.ForeColor = FontDialog1.Color
-            isTeShu_s = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+            isTeShu_s = ColorTranslator.ToHtml(FontDialog1.Color)
 
             isTeShu_arr = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
             For i = LBound(isTeShu_arr) To UBound(isTeShu_arr)

@@ -28,9 +28,9 @@ Partial Public Class Form2
             Me.SR3d.Font = Me.FontDialog1.Font
             Me.SR3d.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            ' This strips the "Color [...]" wrapper, so a named colour such as Red becomes "Red".
+            ' The HTML form keeps a named colour as its name, "Red", and gives others as "#0A141E".
             ' It is always the first field of the stored string.
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             ' Font.ToString() gives "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
@@ -109,7 +109,7 @@ Partial Public Class Form2
             Me.SR4d.Font = Me.FontDialog1.Font
             Me.SR4d.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -169,7 +169,7 @@ Partial Public Class Form2
             Me.SR5d.Font = Me.FontDialog1.Font
             Me.SR5d.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -231,7 +231,7 @@ Partial Public Class Form2
             Me.SR1e.Font = Me.FontDialog1.Font
             Me.SR1e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -292,7 +292,7 @@ Partial Public Class Form2
             Me.SR2e.Font = Me.FontDialog1.Font
             Me.SR2e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -353,7 +353,7 @@ Partial Public Class Form2
             Me.SR3e.Font = Me.FontDialog1.Font
             Me.SR3e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -416,7 +416,7 @@ Partial Public Class Form2
             Me.SR4e.Font = Me.FontDialog1.Font
             Me.SR4e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -478,7 +478,7 @@ Partial Public Class Form2
             Me.SR5e.Font = Me.FontDialog1.Font
             Me.SR5e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
-            fcol = Replace(Replace(Me.FontDialog1.Color.ToString(), "Color [", ""), "]", "")
+            fcol = ColorTranslator.ToHtml(Me.FontDialog1.Color)
 
             Dim fa() As String
             fa = Split(Mid(Me.FontDialog1.Font.ToString(), 2, Len(Me.FontDialog1.Font.ToString()) - 2), ",")
@@ -546,12 +546,12 @@ Partial Public Class Form2
             Else
                 ' Empty or non-numeric text becomes "", which clears the box and is stored as an
                 ' empty string.
-                If Not IsNumeric(num) Then
+                If Not ZhengShu(num) Then
                     num = ""
                 Else
                     ' CInt rounds half to even, so "12.5" gives 12 and "13.5" gives 14, while
-                    ' "007" gives 7. A number outside the Integer range passes IsNumeric but makes
-                    ' CInt raise OverflowException, and this handler has no Try.
+                    ' "007" gives 7. A number outside the Integer range fails ZhengShu and is
+                    ' cleared.
                     num = CInt(num)
                 End If
             End If
@@ -585,7 +585,7 @@ Partial Public Class Form2
             If IsDBNull(num) Then
                 num = ""
             Else
-                If Not IsNumeric(num) Then
+                If Not ZhengShu(num) Then
                     num = ""
                 Else
                     num = CInt(num)
@@ -616,7 +616,7 @@ Partial Public Class Form2
             If IsDBNull(num) Then
                 num = ""
             Else
-                If Not IsNumeric(num) Then
+                If Not ZhengShu(num) Then
                     num = ""
                 Else
                     num = CInt(num)
@@ -647,7 +647,7 @@ Partial Public Class Form2
             If IsDBNull(num) Then
                 num = ""
             Else
-                If Not IsNumeric(num) Then
+                If Not ZhengShu(num) Then
                     num = ""
                 Else
                     num = CInt(num)

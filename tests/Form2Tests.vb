@@ -108,6 +108,26 @@ Public Class Form2Tests
     End Sub
 
     <Fact>
+    Public Sub Numbers_beyond_the_Integer_range_are_cleaned_as_text()
+        Dim big = "99999999999"
+        f.JXAdd.PerformClick()
+        For Each c In {f.T14, f.T54, f.T78, f.T101, f.T33, f.T37, f.T38, f.SR5b, f.SR1f, f.SR5f, f.PT4, Box("JX5", 1)}
+            c.Text = big
+        Next
+        Assert.Equal({"4", "", "", "", "1", "5", "", "5", "", "", "", "0"},
+                     {f.T14.Text, f.T54.Text, f.T78.Text, f.T101.Text, f.T33.Text, f.T37.Text, f.T38.Text, f.SR5b.Text, f.SR1f.Text, f.SR5f.Text, f.PT4.Text, Box("JX5", 1).Text})
+        Assert.Equal({"4", "", "1", "5", ""}, {"Q14", "Q54", "Q33", "Q37", "Q38"}.Select(Function(c) Setting(c)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub A_font_in_an_unnamed_colour_is_stored_and_shown_again()
+        f.SR3d.ForeColor = Color.FromArgb(10, 20, 30)
+        Modal(Sub() Fire(f.SR3d, "OnClick", EventArgs.Empty))
+        Reopen()
+        Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), f.SR3d.ForeColor.ToArgb())
+    End Sub
+
+    <Fact>
     Public Sub Prizes_are_added_named_counted_shared_and_deleted()
         f.JXAdd.PerformClick()
         f.JXAdd.PerformClick()
