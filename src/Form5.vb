@@ -29,6 +29,8 @@ Public Class Form5
         Cn.Close()
         Cn = Nothing
         TianChong()
+        ' A search result shown before the deletion is searched again, so the deleted records leave it.
+        If DataGridView1.DataSource IsNot ShujuBindingSource AndAlso DataGridView1.DataSource IsNot Nothing Then LieBiao()
         MsgBox("数据已清空")
 
     End Sub
@@ -86,7 +88,8 @@ Public Class Form5
         SaveFileDialog1.FileName = "抽奖数据" & Replace(Replace(Replace(Replace(Replace(Format(Now, "yyyy-MM-dd HH:mm:ss"), "/", ""), "\", ""), ":", ""), "-", ""), " ", "") & ".csv"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            If x.Rows.Count <= 0 Then
+            ' The grid's new row, always the last, is no record.
+            If x.Rows.Count <= 0 OrElse x.Rows(0).IsNewRow Then
                 MessageBox.Show("没有记录可以导出", "没有可以导出的项目", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return False
             End If
@@ -100,6 +103,7 @@ Public Class Form5
             Next i
             xC = xC & vbCrLf
             For xRow = 1 To x.Rows.Count
+                If x.Rows(xRow - 1).IsNewRow Then Exit For
                 For xCol = 1 To x.Columns.Count
 
                     Try
@@ -110,10 +114,10 @@ Public Class Form5
                             If x.Item(xCol - 1, xRow - 1).Value.ToString() = "" Then
                                 xC = xC & x.Item(xCol - 1, xRow - 1).Value.ToString() & ","
                             Else
-                                xC = xC & "'" & x.Item(xCol - 1, xRow - 1).Value.ToString() & ","
+                                xC = xC & CsvZhi("'" & x.Item(xCol - 1, xRow - 1).Value.ToString()) & ","
                             End If
                         Else
-                            xC = xC & x.Item(xCol - 1, xRow - 1).Value.ToString() & ","
+                            xC = xC & CsvZhi(x.Item(xCol - 1, xRow - 1).Value.ToString()) & ","
                         End If
                     Catch ex As Exception
                         xC = xC & ","
@@ -134,6 +138,12 @@ Public Class Form5
         Return True
 
 
+    End Function
+
+    ' A value with a comma, a quote or a line break goes in quotes, its quotes doubled, so it stays one field.
+    Function CsvZhi(ByVal s As String) As String
+        If s.IndexOfAny({","c, """"c, ChrW(13), ChrW(10)}) < 0 Then Return s
+        Return """" & s.Replace("""", """""") & """"
     End Function
 
     Private Sub B1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B1.Click

@@ -8,7 +8,7 @@ Public Class Form5Tests
 
     Public Sub New()
         FreshDb()
-        Sql("insert into shuju(Q1,Q3,Q4,Q6) values('一等奖',?,'张三','110101199001011234')", Format(Now.AddDays(-1), "yyyy-MM-dd HH:mm:ss"))
+        Sql("insert into shuju(Q1,Q2,Q3,Q4,Q6) values('一等奖','左,右',?,'张三','110101199001011234')", Format(Now.AddDays(-1), "yyyy-MM-dd HH:mm:ss"))
         Sql("insert into shuju(Q1,Q3,Q4,Q6) values('二等奖',?,'李四','')", Format(Now.AddMonths(-5), "yyyy-MM-dd HH:mm:ss"))
         Sql("insert into shuju(Q1,Q3,Q4,Q6) values('三等奖',?,'王五','')", Format(Now.AddHours(-2), "yyyy-MM-dd HH:mm:ss"))
         f = New Form5()
@@ -44,6 +44,13 @@ Public Class Form5Tests
     End Sub
 
     <Fact>
+    Public Sub Clearing_the_range_after_a_search_leaves_the_search_result_without_them()
+        f.Button1.PerformClick()
+        Modal(Sub() f.B2.PerformClick())
+        Assert.Empty(Prizes())
+    End Sub
+
+    <Fact>
     Public Sub Clearing_all_empties_the_records_and_numbering_starts_again()
         Assert.Equal({"数据已清空"}, Modal(Sub() f.Button2.PerformClick()))
         Assert.Null(f.DataGridView1.DataSource)
@@ -71,9 +78,8 @@ Public Class Form5Tests
         Dim lines = File.ReadAllText(target).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.StartsWith("序号,奖项,备注,时间,姓名,手机号,身份证号,", lines(0))
         Assert.Contains(",'110101199001011234,", lines(1))
+        Assert.Contains(",""左,右"",", lines(1))
         Assert.Equal({"一等奖", "三等奖"}, lines.Skip(1).Take(2).Select(Function(l) l.Split(","c)(1)).ToArray())
-        ' One line a record, then the grid's new row as commas alone.
-        Assert.Equal(4, lines.Length)
-        Assert.Equal("", lines(3).Replace(",", ""))
+        Assert.Equal(3, lines.Length)
     End Sub
 End Class
