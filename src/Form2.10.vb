@@ -666,14 +666,17 @@ Partial Public Class Form2
                 ' A picture already inside the program folder is used where it is, and only the
                 ' folder part is dropped. With StartupPath "C:\App", "C:\App\images\a.png" becomes
                 ' "images\a.png".
-                If Strings.Left(ax, Len(strPath)) = strPath Then
+                If Strings.Left(ax, Len(strPath) + 1) = strPath & System.IO.Path.DirectorySeparatorChar Then
                     ax = Strings.Right(Replace(ax, strPath, ""), Len(Replace(ax, strPath, "")) - 1)
                 Else
                     ax = System.Windows.Forms.Application.StartupPath + "/images/"
                     ' The shrunk copy takes the picked file's name, so pictures with the same name
                     ' from different folders end up as one file under images.
-                    Pzz = GetMinPic(System.Drawing.Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(ax + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic(YuanTu)
+                        Pzz.Save(ax + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     ' Both branches leave ax relative to StartupPath. That relative form is what
                     ' q49 holds and what the preview joins back onto StartupPath.

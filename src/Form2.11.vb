@@ -129,7 +129,7 @@ Partial Public Class Form2
             Dim BianlianAddr As String = Application.StartupPath
             Dim Addr As String = OpenFileDialog1.FileName
             If Addr <> "" Then
-                If Strings.Left(Addr, Len(BianlianAddr)) = BianlianAddr Then
+                If Strings.Left(Addr, Len(BianlianAddr) + 1) = BianlianAddr & System.IO.Path.DirectorySeparatorChar Then
                     ' A file inside the program folder is stored relative to it. With the program
                     ' in C:\App, "C:\App\images\a.png" loses the prefix to become "\images\a.png",
                     ' and Right drops the leading separator to give "images\a.png".
@@ -138,9 +138,11 @@ Partial Public Class Form2
                     Addr = Application.StartupPath & "/images/"
 
                     ''生成缩略图
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-
-                    Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
 
                     Addr = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
@@ -206,15 +208,17 @@ Partial Public Class Form2
             Dim BianlianAddr As String = Application.StartupPath
             Dim Addr As String = OpenFileDialog1.FileName
             If Addr <> "" Then
-                If Strings.Left(Addr, Len(BianlianAddr)) = BianlianAddr Then
+                If Strings.Left(Addr, Len(BianlianAddr) + 1) = BianlianAddr & System.IO.Path.DirectorySeparatorChar Then
                     Addr = Strings.Right(Replace(Addr, BianlianAddr, ""), Len(Replace(Addr, BianlianAddr, "")) - 1)
                 Else
                     Addr = Application.StartupPath & "/images/"
 
                     ''生成缩略图
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-
-                    Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
 
                     Addr = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
@@ -369,8 +373,8 @@ Partial Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Saves T64's font and color as one comma-separated string in q64. Any error is silently
-    ''' ignored.
+    ''' Saves T64's font and color as one comma-separated string in q64. Any error is shown in a
+    ''' message.
     ''' </summary>
     Private Sub T64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T64.Click
         Try
@@ -384,8 +388,8 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            ' The button takes the new font before the write. If the write fails, the empty catch
-            ' below hides the error and q64 keeps its old value.
+            ' The button takes the new font before the write. If the write fails, the catch below
+            ' shows the error and q64 keeps its old value.
             T64.Font = FontDialog1.Font
             T64.ForeColor = FontDialog1.Color
             ' The stored color is its HTML form: a name such as "Red" for known colors, or
@@ -433,6 +437,7 @@ Partial Public Class Form2
             mycn.Close()
             mycn = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
 
         End Try
     End Sub
@@ -502,15 +507,17 @@ Partial Public Class Form2
             Dim BianlianAddr As String = Application.StartupPath
             Dim Addr As String = OpenFileDialog1.FileName
             If Addr <> "" Then
-                If Strings.Left(Addr, Len(BianlianAddr)) = BianlianAddr Then
+                If Strings.Left(Addr, Len(BianlianAddr) + 1) = BianlianAddr & System.IO.Path.DirectorySeparatorChar Then
                     Addr = Strings.Right(Replace(Addr, BianlianAddr, ""), Len(Replace(Addr, BianlianAddr, "")) - 1)
                 Else
                     Addr = Application.StartupPath & "/images/"
 
                     ''生成缩略图
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-
-                    Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
 
                     Addr = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
@@ -730,14 +737,17 @@ Partial Public Class Form2
             Dim BianlianAddr As String = Application.StartupPath
             Dim Addr As String = OpenFileDialog1.FileName
             If Addr <> "" Then
-                If Strings.Left(Addr, Len(BianlianAddr)) = BianlianAddr Then
+                If Strings.Left(Addr, Len(BianlianAddr) + 1) = BianlianAddr & System.IO.Path.DirectorySeparatorChar Then
                     Addr = Strings.Right(Replace(Addr, BianlianAddr, ""), Len(Replace(Addr, BianlianAddr, "")) - 1)
                 Else
                     Addr = Application.StartupPath & "/images/"
 
                     ''生成缩略图
-                    Pzz = GetMinPic(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic(YuanTu)
+                        Pzz.Save(Addr & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     Addr = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
 

@@ -184,15 +184,18 @@ Partial Public Class Form2
                 ' A file inside the program folder is stored as a path relative to that folder.
                 ' With StartupPath "C:\App", "C:\App\images\a.png" becomes "images\a.png" once the
                 ' prefix and its separator are removed.
-                If Microsoft.VisualBasic.Left(S, Len(PathS)) = PathS Then
+                If Microsoft.VisualBasic.Left(S, Len(PathS) + 1) = PathS & System.IO.Path.DirectorySeparatorChar Then
                     S = Microsoft.VisualBasic.Right(Replace(S, PathS, ""), Len(Replace(S, PathS, "")) - 1)
                 Else
                     ' A file from elsewhere is passed through GetMinPic1 and saved into the images
                     ' subfolder under its own file name. Two sources with the same name therefore
                     ' map to the same target file.
                     S = Application.StartupPath + "/images/"
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(S & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(S & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     ' The stored path is relative, and the load below rebuilds the full path by
                     ' prefixing StartupPath and "/".
@@ -232,12 +235,15 @@ Partial Public Class Form2
             Dim PathS As String = Application.StartupPath
             Dim S As String = OpenFileDialog1.FileName
             If S <> "" Then
-                If Microsoft.VisualBasic.Left(S, Len(PathS)) = PathS Then
+                If Microsoft.VisualBasic.Left(S, Len(PathS) + 1) = PathS & System.IO.Path.DirectorySeparatorChar Then
                     S = Microsoft.VisualBasic.Right(Replace(S, PathS, ""), Len(Replace(S, PathS, "")) - 1)
                 Else
                     S = Application.StartupPath + "/images/"
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(S & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(S & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     S = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
@@ -470,6 +476,7 @@ Partial Public Class Form2
             mycn.Close()
             mycn = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
 
         End Try
     End Sub
@@ -524,6 +531,7 @@ Partial Public Class Form2
             mycn.Close()
             mycn = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
 
         End Try
     End Sub

@@ -272,9 +272,12 @@ Partial Public Class Form2
                     ' Any other file is shrunk by GetMinPic1 and saved into the images folder
                     ' under its own file name.
                     Dim NewPathDir As String = Application.StartupPath + "/images/"
-                    Dim NewImg As Image = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-                    NewImg.Save(NewPathDir + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
-                    NewImg = Nothing
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Dim NewImg As Image = GetMinPic1(YuanTu)
+                        NewImg.Save(NewPathDir + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        NewImg.Dispose()
+                        NewImg = Nothing
+                    End Using
                     NewDir = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
                 ' The path is saved before the preview is built, so a preview failure does not
@@ -422,7 +425,7 @@ Partial Public Class Form2
                 ' Unlike Button12, this only checks the startup-path prefix. A wav anywhere below
                 ' that folder is stored relative without copying, so C:\App\music\x.wav is stored
                 ' as "music\x.wav".
-                If Microsoft.VisualBasic.Left(tempStr, Len(tempStrBase)) = tempStrBase Then
+                If Microsoft.VisualBasic.Left(tempStr, Len(tempStrBase) + 1) = tempStrBase & System.IO.Path.DirectorySeparatorChar Then
                     tempStr = Microsoft.VisualBasic.Right(Replace(tempStr, tempStrBase, ""), Len(Replace(tempStr, tempStrBase, "")) - 1)
                 Else
                     File.Copy(tempStr, Application.StartupPath + "/sound/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName), True)
@@ -440,6 +443,8 @@ Partial Public Class Form2
     ''' The reset runs before ShowJX, so Panel1 is rebuilt only after q5 has been rewritten.
     ''' </summary>
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        ' Disposing a row's control frees its window handle and takes it out of Panel1.
+        Do While Panel1.Controls.Count > 0 : Panel1.Controls(0).Dispose() : Loop
         Panel1.Controls.Clear()
         ReStar()
         ShowJX()
@@ -511,12 +516,15 @@ Partial Public Class Form2
             Dim tempStrBase As String = Application.StartupPath
             Dim tempStr As String = OpenFileDialog1.FileName
             If tempStr <> "" Then
-                If Microsoft.VisualBasic.Left(tempStr, Len(tempStrBase)) = tempStrBase Then
+                If Microsoft.VisualBasic.Left(tempStr, Len(tempStrBase) + 1) = tempStrBase & System.IO.Path.DirectorySeparatorChar Then
                     tempStr = Microsoft.VisualBasic.Right(Replace(tempStr, tempStrBase, ""), Len(Replace(tempStr, tempStrBase, "")) - 1)
                 Else
                     tempStr = Application.StartupPath + "/images/"
-                    Pzz = GetMinPic(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(tempStr + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic(YuanTu)
+                        Pzz.Save(tempStr + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     tempStr = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
@@ -563,14 +571,18 @@ Partial Public Class Form2
             ' The relative path resolves against the current working directory, not
             ' Application.StartupPath as elsewhere. If the file is missing, the current image
             ' stays.
+            Dim JiuTu As Image = ZuiXiaoHua.BackgroundImage
             ZuiXiaoHua.BackgroundImage = Image.FromFile("images/sys/zuixiao_bg.png")
+            If JiuTu IsNot Nothing Then JiuTu.Dispose()
         Catch ex As Exception
         End Try
 
     End Sub
     Private Sub ZuiXiaoHua_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZuiXiaoHua.MouseLeave
         Try
+            Dim JiuTu As Image = ZuiXiaoHua.BackgroundImage
             ZuiXiaoHua.BackgroundImage = Image.FromFile("images/sys/zuixiao.png")
+            If JiuTu IsNot Nothing Then JiuTu.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -584,13 +596,17 @@ Partial Public Class Form2
     End Sub
     Private Sub GuanBi_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles GuanBi.MouseHover
         Try
+            Dim JiuTu As Image = GuanBi.BackgroundImage
             GuanBi.BackgroundImage = Image.FromFile("images/sys/guanbi_bg.png")
+            If JiuTu IsNot Nothing Then JiuTu.Dispose()
         Catch ex As Exception
         End Try
     End Sub
     Private Sub GuanBi_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles GuanBi.MouseLeave
         Try
+            Dim JiuTu As Image = GuanBi.BackgroundImage
             GuanBi.BackgroundImage = Image.FromFile("images/sys/guanbi.png")
+            If JiuTu IsNot Nothing Then JiuTu.Dispose()
         Catch ex As Exception
         End Try
     End Sub

@@ -328,7 +328,7 @@ Partial Public Class Form2
             Dim App_Path As String
             App_Path = OpenFileDialog1.FileName
             If App_Path <> "" Then
-                If Microsoft.VisualBasic.Left(App_Path, Len(StartPath)) = StartPath Then
+                If Microsoft.VisualBasic.Left(App_Path, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
                     ' A file already under the program folder is stored by its relative path. For
                     ' startup "C:\App" and file "C:\App\images\bg.png", Replace leaves
                     ' "\images\bg.png" and Right drops the leading separator, giving
@@ -338,8 +338,11 @@ Partial Public Class Form2
                     ' Any other file is copied into the images folder under the same file name, so
                     ' the stored path is always relative to the startup folder.
                     App_Path = Application.StartupPath & "/" & "images/"
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(App_Path & Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(App_Path & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     App_Path = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
                 End If
@@ -377,12 +380,15 @@ Partial Public Class Form2
             Dim App_Path As String
             App_Path = OpenFileDialog1.FileName
             If App_Path <> "" Then
-                If Microsoft.VisualBasic.Left(App_Path, Len(StartPath)) = StartPath Then
+                If Microsoft.VisualBasic.Left(App_Path, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
                     App_Path = Microsoft.VisualBasic.Right(Replace(App_Path, StartPath, ""), Len(Replace(App_Path, StartPath, "")) - 1)
                 Else
                     App_Path = Application.StartupPath & "/" & "images/"
-                    Pzz = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(App_Path & Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic1(YuanTu)
+                        Pzz.Save(App_Path & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     App_Path = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
                 End If

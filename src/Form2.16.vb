@@ -139,12 +139,15 @@ Partial Public Class Form2
             Dim t1 As String = Application.StartupPath
             Dim t2 = OpenFileDialog1.FileName
             If t2 <> "" Then
-                If Microsoft.VisualBasic.Left(t2, Len(t1)) = t1 Then
+                If Microsoft.VisualBasic.Left(t2, Len(t1) + 1) = t1 & System.IO.Path.DirectorySeparatorChar Then
                     t2 = Microsoft.VisualBasic.Right(Replace(t2, t1, ""), Len(Replace(t2, t1, "")) - 1)
                 Else
                     '压缩图片
-                    Pzz = GetMinPic(Image.FromFile(OpenFileDialog1.FileName))
-                    Pzz.Save(Application.StartupPath & "/images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
+                        Pzz = GetMinPic(YuanTu)
+                        Pzz.Save(Application.StartupPath & "/images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Dispose()
+                    End Using
                     Pzz = Nothing
                     t2 = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If

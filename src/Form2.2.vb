@@ -59,14 +59,17 @@ Partial Public Class Form2
                 ' A file already under the program folder is stored as a relative path. For
                 ' example, StartupPath "C:\app" and file "C:\app\images\a.png" give
                 ' "images\a.png", with the leading separator removed.
-                If Microsoft.VisualBasic.Left(i2, Len(str1)) = str1 Then
+                If Microsoft.VisualBasic.Left(i2, Len(str1) + 1) = str1 & System.IO.Path.DirectorySeparatorChar Then
                     i2 = Microsoft.VisualBasic.Right(Replace(i2, str1, ""), Len(Replace(i2, str1, "")) - 1)
                 Else
                     ' Any other file is shrunk and saved under the same file name in the images
                     ' folder, and only that copy's relative path is kept.
                     i2 = System.Windows.Forms.Application.StartupPath & "/images/"
-                    Me.Pzz = GetMinPic(Image.FromFile(Me.OpenFileDialog1.FileName))
-                    Me.Pzz.Save(i2 & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName))
+                    Using YuanTu As Image = Image.FromFile(Me.OpenFileDialog1.FileName)
+                        Me.Pzz = GetMinPic(YuanTu)
+                        Me.Pzz.Save(i2 & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName))
+                        Me.Pzz.Dispose()
+                    End Using
                     Me.Pzz = Nothing
                     i2 = "images/" & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName)
                 End If

@@ -131,7 +131,7 @@ Partial Public Class Form2
             path = OpenFileDialog1.FileName
             ' A file under the startup folder is stored relative to it. Right() also drops the
             ' leading separator, e.g. "<StartupPath>\snd\a.wav" is stored as "snd\a.wav".
-            If Strings.Left(path, Len(curpath)) = curpath Then
+            If Strings.Left(path, Len(curpath) + 1) = curpath & System.IO.Path.DirectorySeparatorChar Then
                 path = Strings.Right(Replace(path, curpath, ""), Len(Replace(path, curpath, "")) - 1)
             End If
             If path <> "" Then
@@ -140,14 +140,14 @@ Partial Public Class Form2
                 cmd = New OleDbCommand(sql, conn)
                 cmd.Parameters.AddWithValue("q3", path)
                 cmd.ExecuteNonQuery()
-                conn.Close()
-                conn = Nothing
                 '********************
                 '保存路径完毕
                 PlayFile(path)
             End If
+            conn.Close()
+            conn = Nothing
         Catch ex As Exception
-
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
     Private Sub JX4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)

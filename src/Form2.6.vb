@@ -113,9 +113,8 @@ Partial Public Class Form2
 
             Dim txt6 As New TextBox
             txt6.Name = "JX6_" & reader("Q0")
-            ' If no prize has Q4 > 0, t4 is 0. The floating-point division does not throw, so the
-            ' text shows an infinity or NaN value instead of a percentage.
-            txt6.Text = Math.Round(CInt(txt4.Text) / t4 * 100, 2) & "%"
+            ' If no prize has Q4 > 0, t4 is 0 and the share shows "0%", as ShowJXGL does.
+            txt6.Text = If(t4 > 0, Math.Round(CInt(txt4.Text) / t4 * 100, 2), 0) & "%"
             txt6.Enabled = False
             txt6.Width = "42"
             txt6.Location = New System.Drawing.Point(353, 30 * i)
@@ -209,7 +208,7 @@ Partial Public Class Form2
             If t2 <> "" Then
                 ' For a file under the startup folder, the prefix and the following separator are
                 ' stripped. With C:\App and C:\App\images\a.png, this stores images\a.png.
-                If Microsoft.VisualBasic.Left(t2, Len(t1)) = t1 Then
+                If Microsoft.VisualBasic.Left(t2, Len(t1) + 1) = t1 & System.IO.Path.DirectorySeparatorChar Then
                     t2 = Microsoft.VisualBasic.Right(Replace(t2, t1, ""), Len(Replace(t2, t1, "")) - 1)
                 Else
                     ' For any other file, the picture is passed through GetMinPic and saved under
@@ -223,6 +222,8 @@ Partial Public Class Form2
                     Pzz = GetMinPic(ss)
 
                     Pzz.Save(t2 & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Pzz.Dispose()
+                    ss.Dispose()
 
 
                     Pzz = Nothing
@@ -351,7 +352,7 @@ Partial Public Class Form2
             Dim t2 = OpenFileDialog1.FileName
 
             If t2 <> "" Then
-                If Microsoft.VisualBasic.Left(t2, Len(t1)) = t1 Then
+                If Microsoft.VisualBasic.Left(t2, Len(t1) + 1) = t1 & System.IO.Path.DirectorySeparatorChar Then
                     t2 = Microsoft.VisualBasic.Right(Replace(t2, t1, ""), Len(Replace(t2, t1, "")) - 1)
                 Else
                     t2 = Application.StartupPath & "/images/"
@@ -363,6 +364,8 @@ Partial Public Class Form2
                     Pzz = GetMinPic(ss)
 
                     Pzz.Save(t2 & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Pzz.Dispose()
+                    ss.Dispose()
 
                     Pzz = Nothing
                     t2 = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
@@ -672,6 +675,8 @@ Partial Public Class Form2
         conn = Nothing
         ' The old rows must be removed first. Their names repeat the same Q0 suffixes, and ShowJX
         ' adds a full new set.
+        ' Disposing a row's control frees its window handle and takes it out of Panel1.
+        Do While Panel1.Controls.Count > 0 : Panel1.Controls(0).Dispose() : Loop
         Panel1.Controls.Clear()
         Call ShowJX()
     End Sub

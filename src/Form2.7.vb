@@ -114,7 +114,7 @@ Partial Public Class Form2
 				' A file under the program folder is stored relative to it. Dropping the folder
 				' prefix and one separator character turns "<startup>\sound\a.wav" into
 				' "sound\a.wav".
-				If Microsoft.VisualBasic.Left(ss2, Len(ss1)) = ss1 Then
+				If Microsoft.VisualBasic.Left(ss2, Len(ss1) + 1) = ss1 & System.IO.Path.DirectorySeparatorChar Then
 					ss2 = Microsoft.VisualBasic.Right(Replace(ss2, ss1, ""), Len(Replace(ss2, ss1, "")) - 1) '如果是 则去除起始路径
 				Else '如果不是
 					' Any other file is copied into the sound folder, replacing a file of the same
@@ -130,13 +130,13 @@ Partial Public Class Form2
 		End Try
 	End Sub
 	Sub PlayFile(ByVal WavPath As String)
-		' An empty path or one not ending in ".wav" stops whatever is playing instead of loading
-		' it.
+		' An empty path or one not ending in ".wav", in any case, stops whatever is playing instead of
+		' loading it.
 		If WavPath = "" Then
 			SoundPlayer.Stop()
 			Exit Sub
 		End If
-		If Microsoft.VisualBasic.Right(WavPath, 4) <> ".wav" Then
+		If LCase(Microsoft.VisualBasic.Right(WavPath, 4)) <> ".wav" Then
 			SoundPlayer.Stop()
 			Exit Sub
 		End If
@@ -275,6 +275,7 @@ Partial Public Class Form2
 			Cn.Close()
 			Cn = Nothing
 		Catch ex As Exception
+			MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
 
 		End Try
 	End Sub
@@ -418,6 +419,7 @@ Partial Public Class Form2
 			Cn.Close()
 			Cn = Nothing
 		Catch ex As Exception
+			MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
 
 		End Try
 	End Sub

@@ -642,8 +642,8 @@ Partial Public Class Form2
             Dim strSQL As String
             cn.ConnectionString = DB_CnStr()
             ' The connection opens before the button is restyled. If it cannot be opened, the
-            ' exception is swallowed below and the button keeps its old look. A failure after this
-            ' point leaves the new look on the button but not in the row.
+            ' error is shown below and the button keeps its old look. A failure after this point
+            ' leaves the new look on the button but not in the row, and is shown too.
             cn.Open()
             SR1d.Font = FontDialog1.Font
             SR1d.ForeColor = FontDialog1.Color
@@ -696,6 +696,7 @@ Partial Public Class Form2
             cn = Nothing
 
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
     ''' <summary>
@@ -756,6 +757,7 @@ Partial Public Class Form2
             cn = Nothing
 
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 End Class

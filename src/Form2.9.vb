@@ -12,7 +12,7 @@ Partial Public Class Form2
     ''' these steps, differing only in button, column and row.
     ''' </summary>
     Private Sub SR3d_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR3d.Click '分类抽奖3等奖字体
-        ' Any exception here is swallowed without a message, whether it comes from the dialog, the
+        ' Any exception here is shown in a message, whether it comes from the dialog, the
         ' connection or the update.
         Try
             Me.FontDialog1.Font = Me.SR3d.Font
@@ -88,6 +88,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
 
 
@@ -152,6 +153,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 
@@ -212,6 +214,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
 
     End Sub
@@ -275,6 +278,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 
@@ -336,6 +340,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 
@@ -399,6 +404,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 
@@ -461,6 +467,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 
@@ -523,6 +530,7 @@ Partial Public Class Form2
             cnstr.Close()
             cnstr = Nothing
         Catch ex As Exception
+            MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
     End Sub
 #End Region

@@ -222,7 +222,7 @@ Public Class Form3
             SoundPlayer.Stop()
             Exit Sub
         End If
-        If Microsoft.VisualBasic.Right(WavPath, 4) <> ".wav" Then
+        If LCase(Microsoft.VisualBasic.Right(WavPath, 4)) <> ".wav" Then
             SoundPlayer.Stop()
             Exit Sub
         End If
