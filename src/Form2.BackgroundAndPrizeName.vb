@@ -15,11 +15,11 @@ Partial Public Class Form2
                 ' The shorter side is scaled by the 2560 ratio. For example, 2560x5120 gives a
                 ' width of 2560 / (5120 / 2560) = 1280. The Double result is rounded when stored
                 ' in the Integer.
-                PicToSizeFW = MaxPic.Width / (MaxPic.Height / 2560)
+                PicToSizeFW = MaxPic.Width / (MaxPic.Height / Int_SmallSize)
                 PicToSizeFH = Int_SmallSize
             Else
                 PicToSizeFW = Int_SmallSize
-                PicToSizeFH = MaxPic.Height / (MaxPic.Width / 2560)
+                PicToSizeFH = MaxPic.Height / (MaxPic.Width / Int_SmallSize)
             End If
             Return New Bitmap(MaxPic, New Size(PicToSizeFW, PicToSizeFH))
         Else
@@ -27,17 +27,17 @@ Partial Public Class Form2
         End If
     End Function
     ''' <summary>
-    ''' Same as GetMinPic, but with Int_SmallSize1 as the limit and 500 as the ratio.
+    ''' Same as GetMinPic, but with Int_SmallSize1 as both the limit and the ratio.
     ''' </summary>
     Private Function GetMinPic1(ByVal MaxPic As System.Drawing.Image) As System.Drawing.Image
         Dim PicToSizeFW As Integer, PicToSizeFH As Integer
         If MaxPic.Height > Int_SmallSize1 Or MaxPic.Width > Int_SmallSize1 Then
             If MaxPic.Height > MaxPic.Width Then
-                PicToSizeFW = MaxPic.Width / (MaxPic.Height / 500)
+                PicToSizeFW = MaxPic.Width / (MaxPic.Height / Int_SmallSize1)
                 PicToSizeFH = Int_SmallSize1
             Else
                 PicToSizeFW = Int_SmallSize1
-                PicToSizeFH = MaxPic.Height / (MaxPic.Width / 500)
+                PicToSizeFH = MaxPic.Height / (MaxPic.Width / Int_SmallSize1)
             End If
             Return New Bitmap(MaxPic, New Size(PicToSizeFW, PicToSizeFH))
         Else
