@@ -106,7 +106,6 @@ Partial Public Class Form2
         Cons = New Data.OleDb.OleDbConnection
         Cons.ConnectionString = DB_CnStr()
         Cons.Open()
-        Cmds = New Data.OleDb.OleDbCommand
         Dim TexB As String = "update jiangxiang set [q1]=? where [q0]=" & TexA(1) & ""
         Cmds = New Data.OleDb.OleDbCommand(TexB, Cons)
         ' OLE DB binds "?" by position, so this single value fills [q1]. This runs on every text

@@ -29,7 +29,7 @@ Partial Public Class Form2
             ' call stores the cleaned value, and this call then stores it again. The nested pass
             ' leaves Text unchanged, which stops the repeat.
             SR5f.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             ' The statement is built from the box after cleaning, so the stored text is a whole
             ' number or empty and matches what the box shows. The digit in the control name picks
@@ -61,7 +61,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR1g.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q5]='" + SR1g.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -85,7 +85,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR2g.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q5]='" + SR2g.Text + "' where [q0]=2"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -109,7 +109,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR3g.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q5]='" + SR3g.Text + "' where [q0]=3"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -133,7 +133,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR4g.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q5]='" + SR4g.Text + "' where [q0]=4"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -157,7 +157,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR5g.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q5]='" + SR5g.Text + "' where [q0]=5"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -184,7 +184,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR1h.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q6]='" + SR1h.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -208,7 +208,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR2h.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q6]='" + SR2h.Text + "' where [q0]=2"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -232,7 +232,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR3h.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q6]='" + SR3h.Text + "' where [q0]=3"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -256,7 +256,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR4h.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q6]='" + SR4h.Text + "' where [q0]=4"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -280,7 +280,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR5h.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q6]='" + SR5h.Text + "' where [q0]=5"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -307,7 +307,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR1i.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q7]='" + SR1i.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -331,7 +331,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR2i.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q7]='" + SR2i.Text + "' where [q0]=2"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -355,7 +355,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR3i.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q7]='" + SR3i.Text + "' where [q0]=3"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -379,7 +379,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR4i.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q7]='" + SR4i.Text + "' where [q0]=4"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -403,7 +403,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR5i.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q7]='" + SR5i.Text + "' where [q0]=5"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -430,7 +430,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR1j.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q12]='" + SR1j.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -454,7 +454,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR2j.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q12]='" + SR2j.Text + "' where [q0]=2"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -478,7 +478,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR3j.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q12]='" + SR3j.Text + "' where [q0]=3"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -502,7 +502,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR4j.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q12]='" + SR4j.Text + "' where [q0]=4"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -526,7 +526,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             SR5j.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update shuru set [q12]='" + SR5j.Text + "' where [q0]=5"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -553,7 +553,6 @@ Partial Public Class Form2
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            myCommand = New OleDbCommand
             sqlstr = "update qnbase set [q45]='" + msg + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
             myCommand.ExecuteNonQuery()
@@ -585,7 +584,6 @@ Partial Public Class Form2
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            myCommand = New OleDbCommand
             sqlstr = "update qnbase set [q46]='" + msg + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
             myCommand.ExecuteNonQuery()
@@ -611,7 +609,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             T47.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update qnbase set [q47]='" + T47.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -638,7 +636,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             T48.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update qnbase set [q48]='" + T48.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -725,7 +723,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             T50.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update qnbase set [q50]='" + T50.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -752,7 +750,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             T51.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update qnbase set [q51]='" + T51.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
@@ -779,7 +777,7 @@ Partial Public Class Form2
                 msg = CStr(CType(msg, Integer))
             End If
             T53.Text = msg
-            Dim myCommand As New OleDbCommand
+            Dim myCommand As OleDbCommand
             Dim sqlstr As String
             sqlstr = "update qnbase set [q53]='" + T53.Text + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)

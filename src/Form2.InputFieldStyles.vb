@@ -74,7 +74,7 @@ Partial Public Class Form2
             ' charset, vertical flag, bold, italic, underline, strikeout. A bold 9pt Arial in Red
             ' gives "Red,Arial,9,3,1,0,1,0,0,0". Changing any step above changes this stored
             ' layout.
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             ' Row q0=3 is level 3. Column q2 holds the level label style, q3 the count label
             ' style, and q4 the entered number.
@@ -143,7 +143,7 @@ Partial Public Class Form2
                 fcol = fcol & ",0"
             End If
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q2]=? where [q0]=4" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -204,7 +204,7 @@ Partial Public Class Form2
                 fcol = fcol & ",0"
             End If
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q2]=? where [q0]=5" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -268,7 +268,7 @@ Partial Public Class Form2
                 fcol = fcol & ",0"
             End If
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=1" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -330,7 +330,7 @@ Partial Public Class Form2
                 fcol = fcol & ",0"
             End If
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=2" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -394,7 +394,7 @@ Partial Public Class Form2
             End If
 
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=3" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -457,7 +457,7 @@ Partial Public Class Form2
             End If
 
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=4" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -520,7 +520,7 @@ Partial Public Class Form2
             End If
 
 
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=5" '事件
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -567,7 +567,7 @@ Partial Public Class Form2
             ' sees a whole number, leaves it as it is and stores it. The outer call then stores
             ' the same value, so a changed entry is written twice.
             Me.SR1f.Text = num
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=1" '项目名称
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -600,7 +600,7 @@ Partial Public Class Form2
                 End If
             End If
             Me.SR2f.Text = num
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=2" '项目名称
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -631,7 +631,7 @@ Partial Public Class Form2
                 End If
             End If
             Me.SR3f.Text = num
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=3" '项目名称
             olecmd = New OleDbCommand(strSql, cnstr)
@@ -662,7 +662,7 @@ Partial Public Class Form2
                 End If
             End If
             Me.SR4f.Text = num
-            Dim olecmd As New OleDbCommand
+            Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=4" '项目名称
             olecmd = New OleDbCommand(strSql, cnstr)

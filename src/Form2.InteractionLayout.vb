@@ -41,7 +41,7 @@ Partial Public Class Form2
             ' differs, setting Text raises TextChanged again, so the nested call saves the same
             ' value before this one does.
             T54.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             ' All settings sit in one row of qnbase, the one with q0 = 1. Each TNN control writes
             ' column qNN.
             Dim stra As String = "update qnbase set [q54]=? where [q0]=1"
@@ -75,7 +75,7 @@ Partial Public Class Form2
                 End If
             End If
             T55.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q55]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T55.Text)
@@ -105,7 +105,7 @@ Partial Public Class Form2
                 End If
             End If
             T56.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q56]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T56.Text)
@@ -186,7 +186,7 @@ Partial Public Class Form2
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
-            Dim p65 As New OleDbCommand
+            Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q57]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
             p65.Parameters.AddWithValue("?", num)
@@ -256,7 +256,7 @@ Partial Public Class Form2
                 End If
             End If
             T59.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q59]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T59.Text)
@@ -283,7 +283,7 @@ Partial Public Class Form2
                 End If
             End If
             T60.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q60]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T60.Text)
@@ -310,7 +310,7 @@ Partial Public Class Form2
                 End If
             End If
             T61.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q61]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T61.Text)
@@ -337,7 +337,7 @@ Partial Public Class Form2
                 End If
             End If
             T62.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q62]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T62.Text)
@@ -361,7 +361,7 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As New OleDbCommand
+            Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q63]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
             p65.Parameters.AddWithValue("?", num)
@@ -428,7 +428,7 @@ Partial Public Class Form2
                 str64 = str64 & ",0"
             End If
 
-            Dim p65 As New OleDbCommand
+            Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q64]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
             p65.Parameters.AddWithValue("?", str64)
@@ -458,7 +458,7 @@ Partial Public Class Form2
                 End If
             End If
             T65.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q65]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T65.Text)
@@ -485,7 +485,7 @@ Partial Public Class Form2
                 End If
             End If
             T66.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q66]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T66.Text)
@@ -555,7 +555,7 @@ Partial Public Class Form2
                 End If
             End If
             T68.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q68]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T68.Text)
@@ -582,7 +582,7 @@ Partial Public Class Form2
                 End If
             End If
             T69.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q69]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T69.Text)
@@ -609,7 +609,7 @@ Partial Public Class Form2
                 End If
             End If
             T70.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q70]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T70.Text)
@@ -636,7 +636,7 @@ Partial Public Class Form2
                 End If
             End If
             T71.Text = numtxt
-            Dim p3 As New OleDbCommand
+            Dim p3 As OleDbCommand
             Dim stra As String = "update qnbase set [q71]=? where [q0]=1"
             p3 = New OleDbCommand(stra, mycn)
             p3.Parameters.AddWithValue("?", T71.Text)
@@ -660,7 +660,7 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As New OleDbCommand
+            Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q72]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
             p65.Parameters.AddWithValue("?", num)
@@ -684,7 +684,7 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As New OleDbCommand
+            Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q73]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
             p65.Parameters.AddWithValue("?", num)
@@ -715,7 +715,7 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As New OleDbCommand
+            Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q74]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
             p65.Parameters.AddWithValue("?", num)

@@ -12,7 +12,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q1]=? where [q0]=2"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR2a.Text)
@@ -30,7 +29,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q1]=? where [q0]=3"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR3a.Text)
@@ -48,7 +46,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q1]=? where [q0]=4"
 
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
@@ -69,7 +66,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q8]=? where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR1c.Text)
@@ -87,7 +83,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q8]=? where [q0]=2"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR2c.Text)
@@ -105,7 +100,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q8]=? where [q0]=3"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR3c.Text)
@@ -123,7 +117,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q8]=? where [q0]=4"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR4c.Text)
@@ -150,7 +143,6 @@ Partial Public Class Form2
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update qnbase set [q30]='" & isTeShu & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -174,7 +166,6 @@ Partial Public Class Form2
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update qnbase set [q31]='" & isTeShu & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -191,7 +182,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q32]=? where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", T32.Text)
@@ -234,7 +224,6 @@ Partial Public Class Form2
                 isTeShu = CType(T33.Text, Integer)
                 T33.Text = CType(T33.Text, Integer)
             End If
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update qnbase set [q33]='" & isTeShu & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -258,7 +247,6 @@ Partial Public Class Form2
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update qnbase set [q34]='" & isTeShu & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -275,7 +263,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q35]=? where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", T35.Text)
@@ -303,7 +290,6 @@ Partial Public Class Form2
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update qnbase set [q36]='" & isTeShu & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -337,7 +323,6 @@ Partial Public Class Form2
                 isTeShu = CType(T37.Text, Integer)
                 T37.Text = CType(T37.Text, Integer)
             End If
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update qnbase set [q37]='" & isTeShu & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -369,7 +354,6 @@ Partial Public Class Form2
             End If
             ' Changing Text re-enters this handler once, with the normalised text.
             T38.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q38]='" & T38.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -396,7 +380,6 @@ Partial Public Class Form2
                 isTeShu = CType(isTeShu, Integer)
             End If
             T39.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q39]='" & T39.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -423,7 +406,6 @@ Partial Public Class Form2
                 isTeShu = CType(isTeShu, Integer)
             End If
             T40.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q40]='" & T40.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -450,7 +432,6 @@ Partial Public Class Form2
                 isTeShu = CType(isTeShu, Integer)
             End If
             T41.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q41]='" & T41.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -477,7 +458,6 @@ Partial Public Class Form2
                 isTeShu = CType(isTeShu, Integer)
             End If
             T42.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q42]='" & T42.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -504,7 +484,6 @@ Partial Public Class Form2
                 isTeShu = CType(isTeShu, Integer)
             End If
             T43.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q43]='" & T43.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -528,7 +507,6 @@ Partial Public Class Form2
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             strSQL = "update shuru set [q11]='" & isTeShu & "' where [q0]=5"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -545,7 +523,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q1]=? where [q0]=5"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR5a.Text)
@@ -577,7 +554,6 @@ Partial Public Class Form2
             End If
             ' This assignment re-enters the handler once when the text changes, as in T33.
             SR5b.Text = isTeShu
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q9]='" & SR5b.Text & "' where [q0]=5"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -594,7 +570,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update shuru set [q8]=? where [q0]=5"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", SR5c.Text)
@@ -612,7 +587,6 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New System.Data.OleDb.OleDbCommand
             Dim strSQL As String = "update qnbase set [q44]=? where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.Parameters.AddWithValue("?", T44.Text)
@@ -685,7 +659,6 @@ Partial Public Class Form2
             Else
                 isTeShu_s = isTeShu_s & ",0"
             End If
-            cmd = New System.Data.OleDb.OleDbCommand
 
             ' The whole string goes in as one parameter, so its commas reach the column unchanged.
             strSQL = "update shuru set [q2]=? where [q0]=1"
@@ -747,7 +720,6 @@ Partial Public Class Form2
             Else
                 isTeShu_s = isTeShu_s & ",0"
             End If
-            cmd = New System.Data.OleDb.OleDbCommand
 
             strSQL = "update shuru set [q2]=? where [q0]=2"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)

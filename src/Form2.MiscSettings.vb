@@ -32,7 +32,7 @@ Partial Public Class Form2
             ' If the normalised text differs, assigning it raises TextChanged again. The second
             ' pass finds a plain integer and writes it, so row 1 is updated twice.
             T101.Text = TextTemp
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             ' After normalisation the quoted value is always an integer's digits, with an optional
             ' minus sign, or empty.
             Dim SqlStr As String = "update qnbase set [q101]='" + T101.Text + "' where [q0]=1"
@@ -62,7 +62,7 @@ Partial Public Class Form2
                 End If
             End If
             T102.Text = TextTemp
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q102]='" + T102.Text + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -79,7 +79,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q98]=? where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.Parameters.AddWithValue("@q98", T98.Text)
@@ -96,7 +96,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q103]=? where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.Parameters.AddWithValue("@q103", T103.Text)
@@ -134,7 +134,7 @@ Partial Public Class Form2
         Dim connection As New OleDbConnection
         connection.ConnectionString = DB_CnStr()
         connection.Open()
-        Dim command As New OleDbCommand
+        Dim command As OleDbCommand
         ' The row key is taken from SelectedValue, so ComboBox1 needs a selection whose value is a
         ' q0 key.
         Dim SqlStr As String = "update jiangxiang set [q7]=? where [q0]=" & ComboBox1.SelectedValue & ""
@@ -162,7 +162,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q104]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -182,7 +182,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q105]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -201,7 +201,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q106]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -224,7 +224,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q107]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -245,7 +245,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q121]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -321,7 +321,7 @@ Partial Public Class Form2
                 End If
             End If
             T123.Text = TextTemp
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q123]='" + T123.Text + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -345,7 +345,7 @@ Partial Public Class Form2
                 End If
             End If
             T124.Text = TextTemp
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q124]='" + T124.Text + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -369,7 +369,7 @@ Partial Public Class Form2
                 End If
             End If
             T125.Text = TextTemp
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q125]='" + T125.Text + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -399,7 +399,7 @@ Partial Public Class Form2
                 End If
             End If
             T126.Text = TextTemp
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q126]='" + T126.Text + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -456,7 +456,7 @@ Partial Public Class Form2
         Dim connection As New OleDbConnection
         connection.ConnectionString = DB_CnStr()
         connection.Open()
-        Dim command As New OleDbCommand
+        Dim command As OleDbCommand
         Dim SqlStr As String = "update jiangxiang set [q5]=[q4]"
         command = New OleDbCommand(SqlStr, connection)
         command.ExecuteNonQuery()
@@ -474,7 +474,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q127]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -494,7 +494,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q128]='" + ZhuangTai + "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -555,7 +555,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [q138]='" & T138.Value & "' where [q0]=1"
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
@@ -648,7 +648,7 @@ Partial Public Class Form2
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
-            Dim command As New OleDbCommand
+            Dim command As OleDbCommand
             Dim SqlStr As String = "update qnbase set [" + IdStr + "]='" + S + "' where [q0]=" & IdInt
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()

@@ -75,7 +75,6 @@ Partial Public Class Form2
         cn.ConnectionString = DB_CnStr()
         cn.Open()
 
-        cmd = New OleDbCommand
         ' A column name cannot be a parameter, so it is joined into the SQL. OLE DB binds the ?
         ' placeholder by position, so the name given to AddWithValue is not used. Every caller
         ' here passes 3, so all print settings go to the qnbase row whose q0 is 3.
@@ -122,7 +121,6 @@ Partial Public Class Form2
         ' again. Setting the same text raises no event, which ends the recursion.
         pt.Text = ptstr
 
-        cmd = New OleDbCommand
         sql = "update qnbase set [" & IdStr & "]=? where [q0]=" & IdInt
         cmd = New OleDbCommand(sql, cn)
         cmd.Parameters.AddWithValue("?", pt.Text)
@@ -291,7 +289,6 @@ Partial Public Class Form2
             PT_ColorStr = PT_ColorStr & "," & "0"
         End If
 
-        cmd = New OleDbCommand
         sql = "update qnbase set [" & IdStr & "]=? where [q0]=" & IdInt
         cmd = New OleDbCommand(sql, cn)
         cmd.Parameters.AddWithValue("?", PT_ColorStr)

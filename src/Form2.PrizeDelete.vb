@@ -40,7 +40,6 @@ Partial Public Class Form2
                 End If
             End If
 
-            cmd = New OleDbCommand()
             c1 = "update jiangxiang set [q8]=? where [q0]=?"
 
             cmd = New OleDbCommand(c1, Conn)
@@ -68,7 +67,6 @@ Partial Public Class Form2
         Conn.ConnectionString = DB_CnStr()
 
         Conn.Open()
-        cmd = New OleDbCommand()
         c1 = "delete * from jiangxiang where [q0]=?"
         cmd = New OleDbCommand(c1, Conn)
         cmd.Parameters.AddWithValue("?", arrAction(1))

@@ -250,7 +250,7 @@ Partial Public Class Form2
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update jiangxiang set [q11]=? where [q0]=?"
             oleco = New OleDbCommand(sql, conn)
             ' OleDb binds ? placeholders by position, not by name, so parameters must be added in
@@ -313,7 +313,7 @@ Partial Public Class Form2
         Dim conn As OleDbConnection = New OleDbConnection()
         conn.ConnectionString = DB_CnStr()
         conn.Open()
-        Dim oleco As New OleDbCommand
+        Dim oleco As OleDbCommand
         Dim sql = "update qnbase set [" & IdStr & "]=? where [q0]=?"
         oleco = New OleDbCommand(sql, conn)
         oleco.Parameters.AddWithValue("@value", NameStr)
@@ -329,7 +329,7 @@ Partial Public Class Form2
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q2]=? where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.Parameters.AddWithValue("@q2", T2.Text)
@@ -430,7 +430,7 @@ Partial Public Class Form2
             T4.Text = s1
             ' Copying into T5 raises T5_TextChanged, so q5 is saved with the same value as q4.
             T5.Text = T4.Text
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q4]='" & T4.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -458,7 +458,7 @@ Partial Public Class Form2
   
             T5.Text = s1
 
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q5]='" & T5.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -485,7 +485,7 @@ Partial Public Class Form2
             End If
             T6.Text = s1
 
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q6]='" & T6.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -512,7 +512,7 @@ Partial Public Class Form2
             End If
             T7.Text = s1
 
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q7]='" & T7.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -540,7 +540,7 @@ Partial Public Class Form2
             T9.Text = s1
             ' Copying into T10 raises T10_TextChanged, so q10 is saved with the same value as q9.
             T10.Text = T9.Text
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q9]='" & T9.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -567,7 +567,7 @@ Partial Public Class Form2
             End If
             T10.Text = s1
 
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q10]='" & T10.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -594,7 +594,7 @@ Partial Public Class Form2
             End If
             T11.Text = s1
 
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q11]='" & T11.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -621,7 +621,7 @@ Partial Public Class Form2
             End If
             T12.Text = s1
 
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q12]='" & T12.Text & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -648,7 +648,7 @@ Partial Public Class Form2
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
-            Dim oleco As New OleDbCommand
+            Dim oleco As OleDbCommand
             Dim sql = "update qnbase set [q13]='" & Q13value & "' where [q0]=1"
             oleco = New OleDbCommand(sql, conn)
             oleco.ExecuteNonQuery()
@@ -667,7 +667,7 @@ Partial Public Class Form2
         Dim conn As OleDbConnection = New OleDbConnection()
         conn.ConnectionString = DB_CnStr()
         conn.Open()
-        Dim oleco As New OleDbCommand
+        Dim oleco As OleDbCommand
         Dim sql = "insert into jiangxiang(Q3,Q9) values('sound\zhong.wav','" & Format(Now(), "yyyy-MM-dd HH:mm:ss") & "')"
         oleco = New OleDbCommand(sql, conn)
         oleco.ExecuteNonQuery()

@@ -12,7 +12,7 @@ Partial Public Class Form2
     Sub KuaiJieJian()
         Dim cmd As OleDbCommand
         Dim conn1 As New OleDbConnection
-        Dim MyAdapter As New OleDbDataAdapter
+        Dim MyAdapter As OleDbDataAdapter
         Dim objrow As DataRow
         Dim mydataset As New DataSet
         Dim mytable As DataTable
@@ -23,7 +23,6 @@ Partial Public Class Form2
         cmd.CommandText = "select Q0,Q1 from jiangxiang order by Q0 asc"
         MyAdapter = New OleDbDataAdapter(cmd)
         MyAdapter.Fill(mydataset, "shuju")
-        mytable = New DataTable
         mytable = mydataset.Tables(0)
         objrow = mytable.NewRow
         objrow("Q0") = "0"
@@ -65,7 +64,6 @@ Partial Public Class Form2
                     num = sender.text
                 End If
             End If
-            cmd = New OleDbCommand()
             sql = "update jiangxiang set [q2]='" & num & "' where [q0]=" & str(1) & ""
             cmd = New OleDbCommand(sql, conn1)
             cmd.ExecuteNonQuery()
@@ -135,7 +133,6 @@ Partial Public Class Form2
                 path = Strings.Right(Replace(path, curpath, ""), Len(Replace(path, curpath, "")) - 1)
             End If
             If path <> "" Then
-                cmd = New OleDbCommand()
                 sql = "update jiangxiang set [q3]=? where [q0]=" & str(1) & ""
                 cmd = New OleDbCommand(sql, conn)
                 cmd.Parameters.AddWithValue("q3", path)
@@ -174,7 +171,6 @@ Partial Public Class Form2
                     sender.text = CInt(sender.text)
                 End If
             End If
-            cmd = New OleDbCommand()
             sql = "update jiangxiang set [q4]=" & CStr(num) & " where [q0]=" & str(1) & ""
             cmd = New OleDbCommand(sql, conn1)
             cmd.ExecuteNonQuery()
@@ -205,7 +201,6 @@ Partial Public Class Form2
                     sender.text = CInt(sender.text)
                 End If
             End If
-            cmd = New OleDbCommand()
             sql = "update jiangxiang set [q5]=" & CStr(num) & " where [q0]=" & str(1) & ""
             cmd = New OleDbCommand(sql, conn1)
             cmd.ExecuteNonQuery()
@@ -280,7 +275,6 @@ Partial Public Class Form2
             Dim sql As String
             conn1.ConnectionString = DB_CnStr()
             conn1.Open()
-            cmd = New OleDbCommand()
             sql = "update jiangxiang set [q6]=? where [q0]=" & str(1) & ""
             cmd = New OleDbCommand(sql, conn1)
             ' The percentage text is stored as shown, "%" included. Appending "" turns Nothing

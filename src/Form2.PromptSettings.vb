@@ -21,7 +21,6 @@ Partial Public Class Form2
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand
         ' Every setting is a column of the single row with q0 = 1. If that row is missing, the
         ' update changes nothing and no error is raised.
         mysql = "update qnbase set [q76]='" & qrq & "' where [q0]=1"
@@ -55,7 +54,6 @@ Partial Public Class Form2
         ' normalized value and writes it a second time on its own connection while this one is
         ' still open.
         T78.Text = T
-        mycmd = New OleDbCommand
         ' The stored value is always a whole-number string or an empty string.
         mysql = "update qnbase set [q78]='" & T78.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
@@ -84,7 +82,6 @@ Partial Public Class Form2
             End If
         End If
         T79.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q79]='" & T79.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -112,7 +109,6 @@ Partial Public Class Form2
             End If
         End If
         T80.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q80]='" & T80.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -140,7 +136,6 @@ Partial Public Class Form2
             End If
         End If
         T81.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q81]='" & T81.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -164,7 +159,6 @@ Partial Public Class Form2
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q82]='" & qrq & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -282,7 +276,6 @@ Partial Public Class Form2
             End If
         End If
         T84.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q84]='" & T84.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -310,7 +303,6 @@ Partial Public Class Form2
             End If
         End If
         T85.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q85]='" & T85.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -338,7 +330,6 @@ Partial Public Class Form2
             End If
         End If
         T86.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q86]='" & T86.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -366,7 +357,6 @@ Partial Public Class Form2
             End If
         End If
         T87.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q87]='" & T87.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -390,7 +380,6 @@ Partial Public Class Form2
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q88]='" & qrq & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -404,7 +393,6 @@ Partial Public Class Form2
         Dim mycmd As OleDbCommand
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand
         ' Free text goes in through a parameter, so quotes are stored as typed. Each keystroke
         ' opens a connection and writes the whole text.
         mysql = "update qnbase set [q89]=? where [q0]=1"
@@ -468,7 +456,6 @@ Partial Public Class Form2
             Else
                 s1 = s1 & ",0"
             End If
-            mycmd = New OleDbCommand
             mysql = "update qnbase set [q90]=? where [q0]=1"
             mycmd = New OleDbCommand(mysql, mycn)
             mycmd.Parameters.AddWithValue("@q90", s1)
@@ -523,7 +510,6 @@ Partial Public Class Form2
             Else
                 s1 = s1 & ",0"
             End If
-            mycmd = New OleDbCommand
             mysql = "update qnbase set [q94]=? where [q0]=1"
             mycmd = New OleDbCommand(mysql, mycn)
             mycmd.Parameters.AddWithValue("@q94", s1)
@@ -556,7 +542,6 @@ Partial Public Class Form2
             End If
         End If
         T91.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q91]='" & T91.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -584,7 +569,6 @@ Partial Public Class Form2
             End If
         End If
         T92.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q92]='" & T92.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -608,7 +592,6 @@ Partial Public Class Form2
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q93]='" & qrq & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -636,7 +619,6 @@ Partial Public Class Form2
             End If
         End If
         T95.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q95]='" & T95.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -664,7 +646,6 @@ Partial Public Class Form2
             End If
         End If
         T96.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q96]='" & T96.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -688,7 +669,6 @@ Partial Public Class Form2
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q97]='" & qrq & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -716,7 +696,6 @@ Partial Public Class Form2
             End If
         End If
         T99.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q99]='" & T99.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
@@ -744,7 +723,6 @@ Partial Public Class Form2
             End If
         End If
         T100.Text = T
-        mycmd = New OleDbCommand
         mysql = "update qnbase set [q100]='" & T100.Text & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()

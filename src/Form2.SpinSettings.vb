@@ -40,7 +40,7 @@ Partial Public Class Form2
 					End If
 				End If
 			End If
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			' Every qnbase setting lives in the single row whose q0 is 1.
 			strCmd1 = "update qnbase set [q14]='" & TX & "' where [q0]=1"
@@ -70,7 +70,7 @@ Partial Public Class Form2
 					T15.Text = CInt(T15.Text)
 				End If
 			End If
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q15]='" & TX & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -86,7 +86,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q16]=? where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -266,7 +266,7 @@ Partial Public Class Form2
 			Else
 				strFont = strFont & ",0"
 			End If
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q21]=? where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -285,7 +285,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q20]=? where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -315,7 +315,7 @@ Partial Public Class Form2
 				End If
 			End If
 			T23.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q23]='" & T23.Text & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -341,7 +341,7 @@ Partial Public Class Form2
 				End If
 			End If
 			T24.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q24]='" & T24.Text & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -356,7 +356,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q25]=? where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -410,7 +410,7 @@ Partial Public Class Form2
 			Else
 				strFont = strFont & ",0"
 			End If
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q26]=? where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -440,7 +440,7 @@ Partial Public Class Form2
 				End If
 			End If
 			T28.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q28]='" & T28.Text & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -466,7 +466,7 @@ Partial Public Class Form2
 				End If
 			End If
 			T29.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q29]='" & T29.Text & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -489,7 +489,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q22]='" & ss1 & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -510,7 +510,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update qnbase set [q27]='" & ss1 & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -532,7 +532,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			' SR1 to SR4 write the same column in shuru rows 1 to 4 respectively.
 			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=1"
@@ -554,7 +554,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=2"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -575,7 +575,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=3"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -596,7 +596,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=4"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -627,7 +627,7 @@ Partial Public Class Form2
 				End If
 			End If
 			SR1b.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q9]='" & SR1b.Text & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -657,7 +657,7 @@ Partial Public Class Form2
 				End If
 			End If
 			SR2b.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q9]='" & SR2b.Text & "' where [q0]=2"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -687,7 +687,7 @@ Partial Public Class Form2
 				End If
 			End If
 			SR3b.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q9]='" & SR3b.Text & "' where [q0]=3"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -718,7 +718,7 @@ Partial Public Class Form2
 				End If
 			End If
 			SR4b.Text = TX
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q9]='" & SR4b.Text & "' where [q0]=4"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
@@ -733,7 +733,7 @@ Partial Public Class Form2
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
-			Dim com1 As New OleDbCommand '安排好命令
+			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			strCmd1 = "update shuru set [q1]=? where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例

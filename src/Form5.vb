@@ -165,7 +165,6 @@ Public Class Form5
         Dim cmd As OleDb.OleDbCommand
 
         Cn = New OleDb.OleDbConnection
-        da = New OleDb.OleDbDataAdapter
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
