@@ -51,36 +51,36 @@ Partial Public Class Form2
             Me.OpenFileDialog1.FileName = ""
             Me.OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             Me.OpenFileDialog1.ShowDialog()
-            Dim str1 As String, i2 As String
-            str1 = System.Windows.Forms.Application.StartupPath
-            i2 = Me.OpenFileDialog1.FileName
+            Dim StartPath As String, FilePath As String
+            StartPath = System.Windows.Forms.Application.StartupPath
+            FilePath = Me.OpenFileDialog1.FileName
 
-            If i2 <> "" Then
+            If FilePath <> "" Then
                 ' A file already under the program folder is stored as a relative path. For
                 ' example, StartupPath "C:\app" and file "C:\app\images\a.png" give
                 ' "images\a.png", with the leading separator removed.
-                If Microsoft.VisualBasic.Left(i2, Len(str1) + 1) = str1 & System.IO.Path.DirectorySeparatorChar Then
-                    i2 = Microsoft.VisualBasic.Right(Replace(i2, str1, ""), Len(Replace(i2, str1, "")) - 1)
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
                     ' Any other file is shrunk and saved under the same file name in the images
                     ' folder, and only that copy's relative path is kept.
-                    i2 = System.Windows.Forms.Application.StartupPath & "/images/"
+                    FilePath = System.Windows.Forms.Application.StartupPath & "/images/"
                     Using YuanTu As Image = Image.FromFile(Me.OpenFileDialog1.FileName)
                         Me.Pzz = GetMinPic(YuanTu)
-                        Me.Pzz.Save(i2 & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName))
+                        Me.Pzz.Save(FilePath & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName))
                         Me.Pzz.Dispose()
                     End Using
                     Me.Pzz = Nothing
-                    i2 = "images/" & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName)
+                    FilePath = "images/" & System.IO.Path.GetFileName(Me.OpenFileDialog1.FileName)
                 End If
 
-                Call EditTextSub(i2, "q1", 1)
+                Call EditTextSub(FilePath, "q1", 1)
                 Try
                     Dim mimgnew As Image
                     Dim mimg As Image
                     ' The relative path is joined back onto StartupPath, so this loads the picture
                     ' from either branch.
-                    mimg = Image.FromFile(System.Windows.Forms.Application.StartupPath & "/" & i2)
+                    mimg = Image.FromFile(System.Windows.Forms.Application.StartupPath & "/" & FilePath)
                     ' Drawing into a new Bitmap and disposing the loaded image releases the file
                     ' lock that Image.FromFile holds. A button 2 pixels wide or high or smaller
                     ' makes this throw, and the empty Catch below ignores that.

@@ -659,37 +659,37 @@ Partial Public Class Form2
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
             strPath = System.Windows.Forms.Application.StartupPath
-            Dim ax As String = OpenFileDialog1.FileName
-            If ax <> "" Then
+            Dim FilePath As String = OpenFileDialog1.FileName
+            If FilePath <> "" Then
                 ' A picture already inside the program folder is used where it is, and only the
                 ' folder part is dropped. With StartupPath "C:\App", "C:\App\images\a.png" becomes
                 ' "images\a.png".
-                If Strings.Left(ax, Len(strPath) + 1) = strPath & System.IO.Path.DirectorySeparatorChar Then
-                    ax = Strings.Right(Replace(ax, strPath, ""), Len(Replace(ax, strPath, "")) - 1)
+                If Strings.Left(FilePath, Len(strPath) + 1) = strPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Strings.Right(Replace(FilePath, strPath, ""), Len(Replace(FilePath, strPath, "")) - 1)
                 Else
-                    ax = System.Windows.Forms.Application.StartupPath + "/images/"
+                    FilePath = System.Windows.Forms.Application.StartupPath + "/images/"
                     ' The shrunk copy takes the picked file's name, so pictures with the same name
                     ' from different folders end up as one file under images.
                     Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
                         Pzz = GetMinPic(YuanTu)
-                        Pzz.Save(ax + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Save(FilePath + System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                         Pzz.Dispose()
                     End Using
                     Pzz = Nothing
-                    ' Both branches leave ax relative to StartupPath. That relative form is what
+                    ' Both branches leave FilePath relative to StartupPath. That relative form is what
                     ' q49 holds and what the preview joins back onto StartupPath.
-                    ax = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
                 ' The path is stored before the preview is built, so a picture that fails to load
                 ' for the preview is still saved as the setting.
-                EditTextSub(ax, "q49", 1)
+                EditTextSub(FilePath, "q49", 1)
                 ' Preview failures are ignored here: the button keeps its previous image while the
                 ' new path stays saved.
                 Try
                     ' Image.FromFile keeps the file open until the image is disposed. The resized
                     ' Bitmap is a separate copy, so disposing ipic releases the file while the
                     ' button keeps kzpic.
-                    Dim ipic As System.Drawing.Image = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath + "/" + ax)
+                    Dim ipic As System.Drawing.Image = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath + "/" + FilePath)
                     ' The Bitmap constructor stretches to the given size without keeping the
                     ' aspect ratio. For example, a 100x40 button gets a 98x38 picture, 2 pixels
                     ' narrower and shorter than the button.

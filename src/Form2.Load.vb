@@ -136,11 +136,11 @@ Partial Public Class Form2
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
-            Dim t1 As String = Application.StartupPath
-            Dim t2 = OpenFileDialog1.FileName
-            If t2 <> "" Then
-                If Microsoft.VisualBasic.Left(t2, Len(t1) + 1) = t1 & System.IO.Path.DirectorySeparatorChar Then
-                    t2 = Microsoft.VisualBasic.Right(Replace(t2, t1, ""), Len(Replace(t2, t1, "")) - 1)
+            Dim StartPath As String = Application.StartupPath
+            Dim FilePath = OpenFileDialog1.FileName
+            If FilePath <> "" Then
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
                     '压缩图片
                     Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
@@ -149,11 +149,11 @@ Partial Public Class Form2
                         Pzz.Dispose()
                     End Using
                     Pzz = Nothing
-                    t2 = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
-                EditTextSub(t2, "q8", 1)
-                TuPian(B3, t2)
-                ZhiZhen(t2)
+                EditTextSub(FilePath, "q8", 1)
+                TuPian(B3, FilePath)
+                ZhiZhen(FilePath)
             End If
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)

@@ -262,12 +262,12 @@ Partial Public Class Form2
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
             If OpenFileDialog1.FileName <> "" Then
-                Dim NewDir As String
+                Dim FilePath As String
                 ' After the startup path is removed, characters 2 to 7 are compared with "images",
                 ' skipping the leading separator. C:\App\images\a.png under C:\App becomes
                 ' "\images\a.png", so "images\a.png" is stored and the file is not copied.
                 If Mid(Replace(OpenFileDialog1.FileName, Application.StartupPath, ""), 2, 6) = "images" Then
-                    NewDir = Microsoft.VisualBasic.Right(Replace(OpenFileDialog1.FileName, Application.StartupPath, ""), Len(Replace(OpenFileDialog1.FileName, Application.StartupPath, "")) - 1)
+                    FilePath = Microsoft.VisualBasic.Right(Replace(OpenFileDialog1.FileName, Application.StartupPath, ""), Len(Replace(OpenFileDialog1.FileName, Application.StartupPath, "")) - 1)
                 Else
                     ' Any other file is shrunk by GetMinPic1 and saved into the images folder
                     ' under its own file name.
@@ -278,13 +278,13 @@ Partial Public Class Form2
                         NewImg.Dispose()
                         NewImg = Nothing
                     End Using
-                    NewDir = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
                 ' The path is saved before the preview is built, so a preview failure does not
                 ' undo it.
-                EditTextSub(NewDir, "q122", 1)
+                EditTextSub(FilePath, "q122", 1)
                 Try
-                    Dim myImage As Image = Image.FromFile(Application.StartupPath + "/" + NewDir)
+                    Dim myImage As Image = Image.FromFile(Application.StartupPath + "/" + FilePath)
                     ' The preview is a copy 2 pixels narrower and shorter than the button.
                     ' Disposing the source afterwards releases the file that Image.FromFile keeps
                     ' open.

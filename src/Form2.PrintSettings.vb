@@ -322,33 +322,33 @@ Partial Public Class Form2
             OpenFileDialog1.ShowDialog()
             Dim StartPath As String
             StartPath = Application.StartupPath
-            Dim App_Path As String
-            App_Path = OpenFileDialog1.FileName
-            If App_Path <> "" Then
-                If Microsoft.VisualBasic.Left(App_Path, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+            Dim FilePath As String
+            FilePath = OpenFileDialog1.FileName
+            If FilePath <> "" Then
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
                     ' A file already under the program folder is stored by its relative path. For
                     ' startup "C:\App" and file "C:\App\images\bg.png", Replace leaves
                     ' "\images\bg.png" and Right drops the leading separator, giving
                     ' "images\bg.png".
-                    App_Path = Microsoft.VisualBasic.Right(Replace(App_Path, StartPath, ""), Len(Replace(App_Path, StartPath, "")) - 1)
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
                     ' Any other file is copied into the images folder under the same file name, so
                     ' the stored path is always relative to the startup folder.
-                    App_Path = Application.StartupPath & "/" & "images/"
+                    FilePath = Application.StartupPath & "/" & "images/"
                     Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
                         Pzz = GetMinPic1(YuanTu)
-                        Pzz.Save(App_Path & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Save(FilePath & Path.GetFileName(OpenFileDialog1.FileName))
                         Pzz.Dispose()
                     End Using
                     Pzz = Nothing
-                    App_Path = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
                 End If
                 ' The path is saved before the preview is built. A failure in the preview below is
                 ' swallowed, so the new setting stays in place.
-                EditTextSub(App_Path, "q3", 3)
+                EditTextSub(FilePath, "q3", 3)
                 Try
                     Dim Src As Image
-                    Src = Image.FromFile(Application.StartupPath & "/" & App_Path)
+                    Src = Image.FromFile(Application.StartupPath & "/" & FilePath)
                     Dim bmp As Image
                     ' A 100 by 40 button gets a 98 by 38 preview.
                     bmp = New Bitmap(Src, Button15.Width - 2, Button15.Height - 2)
@@ -374,26 +374,26 @@ Partial Public Class Form2
             OpenFileDialog1.ShowDialog()
             Dim StartPath As String
             StartPath = Application.StartupPath
-            Dim App_Path As String
-            App_Path = OpenFileDialog1.FileName
-            If App_Path <> "" Then
-                If Microsoft.VisualBasic.Left(App_Path, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
-                    App_Path = Microsoft.VisualBasic.Right(Replace(App_Path, StartPath, ""), Len(Replace(App_Path, StartPath, "")) - 1)
+            Dim FilePath As String
+            FilePath = OpenFileDialog1.FileName
+            If FilePath <> "" Then
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
-                    App_Path = Application.StartupPath & "/" & "images/"
+                    FilePath = Application.StartupPath & "/" & "images/"
                     Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
                         Pzz = GetMinPic1(YuanTu)
-                        Pzz.Save(App_Path & Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Save(FilePath & Path.GetFileName(OpenFileDialog1.FileName))
                         Pzz.Dispose()
                     End Using
                     Pzz = Nothing
-                    App_Path = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
                 End If
                 ' These are the same steps as Button15, but the path goes to column q9.
-                EditTextSub(App_Path, "q9", 3)
+                EditTextSub(FilePath, "q9", 3)
                 Try
                     Dim Src As Image
-                    Src = Image.FromFile(Application.StartupPath & "/" & App_Path)
+                    Src = Image.FromFile(Application.StartupPath & "/" & FilePath)
                     Dim bmp As Image
                     bmp = New Bitmap(Src, Button16.Width - 2, Button16.Height - 2)
                     Src.Dispose()

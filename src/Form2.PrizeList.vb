@@ -197,23 +197,23 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub JX11_click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' FileName is cleared first, so a cancelled dialog leaves "" and the t2 <> "" branch
+            ' FileName is cleared first, so a cancelled dialog leaves "" and the FilePath <> "" branch
             ' is skipped. The result of ShowDialog is not checked.
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
-            Dim t1 As String = Application.StartupPath
-            Dim t2 = OpenFileDialog1.FileName
+            Dim StartPath As String = Application.StartupPath
+            Dim FilePath = OpenFileDialog1.FileName
 
-            If t2 <> "" Then
+            If FilePath <> "" Then
                 ' For a file under the startup folder, the prefix and the following separator are
                 ' stripped. With C:\App and C:\App\images\a.png, this stores images\a.png.
-                If Microsoft.VisualBasic.Left(t2, Len(t1) + 1) = t1 & System.IO.Path.DirectorySeparatorChar Then
-                    t2 = Microsoft.VisualBasic.Right(Replace(t2, t1, ""), Len(Replace(t2, t1, "")) - 1)
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
                     ' For any other file, the picture is passed through GetMinPic and saved under
                     ' images with its original file name. The stored path is then images/<name>.
-                    t2 = Application.StartupPath & "/images/"
+                    FilePath = Application.StartupPath & "/images/"
                     Dim ss As Image
                     ss = Image.FromFile(OpenFileDialog1.FileName)
 
@@ -221,25 +221,25 @@ Partial Public Class Form2
                     '压缩图片
                     Pzz = GetMinPic(ss)
 
-                    Pzz.Save(t2 & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Pzz.Save(FilePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                     Pzz.Dispose()
                     ss.Dispose()
 
 
                     Pzz = Nothing
-                    t2 = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
             End If
 
-            If IsDBNull(t2) Then
+            If IsDBNull(FilePath) Then
                 Exit Sub
             End If
-            If t2 = "" Then
+            If FilePath = "" Then
                 Exit Sub
             End If
 
   
-            Dim img As Image = Image.FromFile(Application.StartupPath & "/" & t2)
+            Dim img As Image = Image.FromFile(Application.StartupPath & "/" & FilePath)
             Dim FuImage As Image
             FuImage = New Bitmap(img)
             img.Dispose()
@@ -255,7 +255,7 @@ Partial Public Class Form2
             oleco = New OleDbCommand(sql, conn)
             ' OleDb binds ? placeholders by position, not by name, so parameters must be added in
             ' the same order as in the SQL.
-            oleco.Parameters.AddWithValue("@q11", t2)
+            oleco.Parameters.AddWithValue("@q11", FilePath)
             oleco.Parameters.AddWithValue("@q0", CInt(tt(1)))
             oleco.ExecuteNonQuery()
             conn.Close()
@@ -348,14 +348,14 @@ Partial Public Class Form2
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
-            Dim t1 As String = Application.StartupPath
-            Dim t2 = OpenFileDialog1.FileName
+            Dim StartPath As String = Application.StartupPath
+            Dim FilePath = OpenFileDialog1.FileName
 
-            If t2 <> "" Then
-                If Microsoft.VisualBasic.Left(t2, Len(t1) + 1) = t1 & System.IO.Path.DirectorySeparatorChar Then
-                    t2 = Microsoft.VisualBasic.Right(Replace(t2, t1, ""), Len(Replace(t2, t1, "")) - 1)
+            If FilePath <> "" Then
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
-                    t2 = Application.StartupPath & "/images/"
+                    FilePath = Application.StartupPath & "/images/"
                     Dim ss As Image
                     ss = Image.FromFile(OpenFileDialog1.FileName)
 
@@ -363,19 +363,19 @@ Partial Public Class Form2
                     '压缩图片
                     Pzz = GetMinPic(ss)
 
-                    Pzz.Save(t2 & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    Pzz.Save(FilePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                     Pzz.Dispose()
                     ss.Dispose()
 
                     Pzz = Nothing
-                    t2 = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
 
-                EditTextSub(t2, "q3", 1)
+                EditTextSub(FilePath, "q3", 1)
 
 
                 Try
-                    Dim img As Image = Image.FromFile(Application.StartupPath & "/" & t2)
+                    Dim img As Image = Image.FromFile(Application.StartupPath & "/" & FilePath)
                     Dim FuImage As Image
                     ' The thumbnail is 2 px smaller than the button in each direction. A 100×40
                     ' button gets a 98×38 image.
@@ -389,10 +389,10 @@ Partial Public Class Form2
             End If
 
 
-            ' Runs even when the dialog was cancelled. Then t2 is "", FromFile throws, and the
+            ' Runs even when the dialog was cancelled. Then FilePath is "", FromFile throws, and the
             ' empty Catch leaves Pan1 unchanged.
             Try
-                Dim img As Image = Image.FromFile(Application.StartupPath & "/" & t2)
+                Dim img As Image = Image.FromFile(Application.StartupPath & "/" & FilePath)
                 Dim FuImage As Image
                 FuImage = New Bitmap(img)
                 img.Dispose()

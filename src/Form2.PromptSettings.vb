@@ -172,37 +172,37 @@ Partial Public Class Form2
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
-            Dim PathS As String = Application.StartupPath
-            Dim S As String = OpenFileDialog1.FileName
-            If S <> "" Then
+            Dim StartPath As String = Application.StartupPath
+            Dim FilePath As String = OpenFileDialog1.FileName
+            If FilePath <> "" Then
                 ' A file inside the program folder is stored as a path relative to that folder.
                 ' With StartupPath "C:\App", "C:\App\images\a.png" becomes "images\a.png" once the
                 ' prefix and its separator are removed.
-                If Microsoft.VisualBasic.Left(S, Len(PathS) + 1) = PathS & System.IO.Path.DirectorySeparatorChar Then
-                    S = Microsoft.VisualBasic.Right(Replace(S, PathS, ""), Len(Replace(S, PathS, "")) - 1)
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
                     ' A file from elsewhere is passed through GetMinPic1 and saved into the images
                     ' subfolder under its own file name. Two sources with the same name therefore
                     ' map to the same target file.
-                    S = Application.StartupPath + "/images/"
+                    FilePath = Application.StartupPath + "/images/"
                     Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
                         Pzz = GetMinPic1(YuanTu)
-                        Pzz.Save(S & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Save(FilePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                         Pzz.Dispose()
                     End Using
                     Pzz = Nothing
                     ' The stored path is relative, and the load below rebuilds the full path by
                     ' prefixing StartupPath and "/".
-                    S = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
                 ' The path is saved before the preview is built, so a failure in the preview does
                 ' not undo the saved setting.
-                EditTextSub(S, "q77", 1)
+                EditTextSub(FilePath, "q77", 1)
                 Try
                     ' Image.FromFile keeps the file locked until the image is disposed. Copying it
                     ' into a new Bitmap and then disposing the original releases the file, while
                     ' the button keeps the copy.
-                    Dim s1 As Image = Image.FromFile(Application.StartupPath & "/" & S)
+                    Dim s1 As Image = Image.FromFile(Application.StartupPath & "/" & FilePath)
                     ' The preview is 2 pixels smaller than the button in each direction, so a 100
                     ' by 40 button shows a 98 by 38 image.
                     Dim bm1 As New Bitmap(s1, Button7.Width - 2, Button7.Height - 2)
@@ -226,24 +226,24 @@ Partial Public Class Form2
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.Filter = "All Image Files|*.bmp;*.gif;*.jpeg;*.jpg;*.png"
             OpenFileDialog1.ShowDialog()
-            Dim PathS As String = Application.StartupPath
-            Dim S As String = OpenFileDialog1.FileName
-            If S <> "" Then
-                If Microsoft.VisualBasic.Left(S, Len(PathS) + 1) = PathS & System.IO.Path.DirectorySeparatorChar Then
-                    S = Microsoft.VisualBasic.Right(Replace(S, PathS, ""), Len(Replace(S, PathS, "")) - 1)
+            Dim StartPath As String = Application.StartupPath
+            Dim FilePath As String = OpenFileDialog1.FileName
+            If FilePath <> "" Then
+                If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+                    FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1)
                 Else
-                    S = Application.StartupPath + "/images/"
+                    FilePath = Application.StartupPath + "/images/"
                     Using YuanTu As Image = Image.FromFile(OpenFileDialog1.FileName)
                         Pzz = GetMinPic1(YuanTu)
-                        Pzz.Save(S & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                        Pzz.Save(FilePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                         Pzz.Dispose()
                     End Using
                     Pzz = Nothing
-                    S = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+                    FilePath = "images/" + System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
-                EditTextSub(S, "q83", 1)
+                EditTextSub(FilePath, "q83", 1)
                 Try
-                    Dim s1 As Image = Image.FromFile(Application.StartupPath & "/" & S)
+                    Dim s1 As Image = Image.FromFile(Application.StartupPath & "/" & FilePath)
                     Dim bm1 As New Bitmap(s1, Button6.Width - 2, Button6.Height - 2)
                     s1.Dispose()
                     Button6.Image = bm1

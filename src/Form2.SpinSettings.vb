@@ -106,25 +106,25 @@ Partial Public Class Form2
 			OpenFileDialog1.FileName = ""
 			OpenFileDialog1.Filter = "Wav　文件(*.wav)|*.wav"
 			OpenFileDialog1.ShowDialog()
-			Dim ss1 As String = System.Windows.Forms.Application.StartupPath
-			Dim ss2 As String = OpenFileDialog1.FileName
+			Dim StartPath As String = System.Windows.Forms.Application.StartupPath
+			Dim FilePath As String = OpenFileDialog1.FileName
 			' FileName was reset to "" above, so a cancelled dialog leaves it empty and nothing is
 			' changed.
-			If ss2 <> "" Then
+			If FilePath <> "" Then
 				' A file under the program folder is stored relative to it. Dropping the folder
 				' prefix and one separator character turns "<startup>\sound\a.wav" into
 				' "sound\a.wav".
-				If Microsoft.VisualBasic.Left(ss2, Len(ss1) + 1) = ss1 & System.IO.Path.DirectorySeparatorChar Then
-					ss2 = Microsoft.VisualBasic.Right(Replace(ss2, ss1, ""), Len(Replace(ss2, ss1, "")) - 1) '如果是 则去除起始路径
+				If Microsoft.VisualBasic.Left(FilePath, Len(StartPath) + 1) = StartPath & System.IO.Path.DirectorySeparatorChar Then
+					FilePath = Microsoft.VisualBasic.Right(Replace(FilePath, StartPath, ""), Len(Replace(FilePath, StartPath, "")) - 1) '如果是 则去除起始路径
 				Else '如果不是
 					' Any other file is copied into the sound folder, replacing a file of the same
 					' name, and saved as "sound/<name>". If the copy throws, nothing is saved or
 					' played.
-					System.IO.File.Copy(ss2, System.Windows.Forms.Application.StartupPath & "/sound/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName), True) '复制此文件至相应目录
-					ss2 = "sound/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
+					System.IO.File.Copy(FilePath, System.Windows.Forms.Application.StartupPath & "/sound/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName), True) '复制此文件至相应目录
+					FilePath = "sound/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
 				End If
-				EditTextSub(ss2, "q17", 1)
-				PlayFile(ss2)
+				EditTextSub(FilePath, "q17", 1)
+				PlayFile(FilePath)
 			End If
 		Catch ex As Exception
 		End Try
