@@ -601,8 +601,8 @@ Partial Public Class Form2
     Private Sub SR1d_Click(sender As System.Object, e As System.EventArgs) Handles SR1d.Click
         Try
 
-            Dim isTeShu_arr(), isTeShu_arr2() As Object
-            Dim isTeShu_s As String
+            Dim fa(), fa1() As Object
+            Dim fcol As String
             Dim i As Object
             ' Presetting the dialog from the button makes it open on the current look, and it
             ' still holds that look if cancelled. The ShowDialog result is not checked, so Cancel
@@ -623,47 +623,47 @@ Partial Public Class Form2
             SR1d.ForeColor = FontDialog1.Color
             ' The colour comes first, in HTML form: a named colour gives its name, "Red", an
             ' unnamed one "#0A141E", so no comma of its own shifts the fields.
-            isTeShu_s = ColorTranslator.ToHtml(FontDialog1.Color)
+            fcol = ColorTranslator.ToHtml(FontDialog1.Color)
 
             ' Font.ToString has the form "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
             ' GdiVerticalFont=False]". Mid drops the outer brackets, the split gives five
             ' "key=value" pieces, and the loop keeps only each value, with True/False turned into
             ' 1/0.
-            isTeShu_arr = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
-            For i = LBound(isTeShu_arr) To UBound(isTeShu_arr)
+            fa = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
+            For i = LBound(fa) To UBound(fa)
                 ' Index 1 is the text after the first "=", so a piece without "=" makes this throw
                 ' and nothing is saved.
-                isTeShu_arr2 = Split(isTeShu_arr(i), "=")
-                isTeShu_s = isTeShu_s & "," & Replace(Replace(isTeShu_arr2(1), "True", "1"), "False", "0")
+                fa1 = Split(fa(i), "=")
+                fcol = fcol & "," & Replace(Replace(fa1(1), "True", "1"), "False", "0")
             Next
             ' Four style flags follow in a fixed order: bold, italic, underline, strikeout.
             ' Example: "Red,Arial,9,3,1,0,1,0,0,0" is red 9-point Arial, bold only. Whatever reads
             ' q2 depends on this field order.
             If FontDialog1.Font.Bold Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Italic Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Underline Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Strikeout Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
 
             ' The whole string goes in as one parameter, so its commas reach the column unchanged.
             strSQL = "update shuru set [q2]=? where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
-            cmd.Parameters.AddWithValue("?", isTeShu_s)
+            cmd.Parameters.AddWithValue("?", fcol)
             cmd.ExecuteNonQuery()
             cn.Close()
             cn = Nothing
@@ -679,8 +679,8 @@ Partial Public Class Form2
     Private Sub SR2d_Click(sender As System.Object, e As System.EventArgs) Handles SR2d.Click
         Try
 
-            Dim isTeShu_arr(), isTeShu_arr2() As Object
-            Dim isTeShu_s As String
+            Dim fa(), fa1() As Object
+            Dim fcol As String
             Dim i As Object
             FontDialog1.Font = SR2d.Font
             FontDialog1.Color = SR2d.ForeColor
@@ -693,37 +693,37 @@ Partial Public Class Form2
             cn.Open()
             SR2d.Font = FontDialog1.Font
             SR2d.ForeColor = FontDialog1.Color
-            isTeShu_s = ColorTranslator.ToHtml(FontDialog1.Color)
+            fcol = ColorTranslator.ToHtml(FontDialog1.Color)
 
-            isTeShu_arr = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
-            For i = LBound(isTeShu_arr) To UBound(isTeShu_arr)
-                isTeShu_arr2 = Split(isTeShu_arr(i), "=")
-                isTeShu_s = isTeShu_s & "," & Replace(Replace(isTeShu_arr2(1), "True", "1"), "False", "0")
+            fa = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
+            For i = LBound(fa) To UBound(fa)
+                fa1 = Split(fa(i), "=")
+                fcol = fcol & "," & Replace(Replace(fa1(1), "True", "1"), "False", "0")
             Next
             If FontDialog1.Font.Bold Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Italic Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Underline Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Strikeout Then
-                isTeShu_s = isTeShu_s & ",1"
+                fcol = fcol & ",1"
             Else
-                isTeShu_s = isTeShu_s & ",0"
+                fcol = fcol & ",0"
             End If
 
             strSQL = "update shuru set [q2]=? where [q0]=2"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
-            cmd.Parameters.AddWithValue("?", isTeShu_s)
+            cmd.Parameters.AddWithValue("?", fcol)
             cmd.ExecuteNonQuery()
             cn.Close()
             cn = Nothing

@@ -230,7 +230,7 @@ Partial Public Class Form2
         Dim pt As Button
         Dim PT_Font() As Object
         Dim PT_Font1() As Object
-        Dim PT_ColorStr As String
+        Dim PT_FontStr As String
         Dim PT_I As Object
         Dim sql As String
         Dim cmd As OleDbCommand
@@ -251,7 +251,7 @@ Partial Public Class Form2
 
         ' A named colour gives "Red". An unnamed one gives "#0A141E", so the font name is always
         ' the second field.
-        PT_ColorStr = ColorTranslator.ToHtml(FontDialog1.Color)
+        PT_FontStr = ColorTranslator.ToHtml(FontDialog1.Color)
         ' A font prints like "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
         ' GdiVerticalFont=False]". Dropping the first and last characters and splitting on commas
         ' leaves five "key=value" parts, and only the value of each part is kept.
@@ -261,37 +261,37 @@ Partial Public Class Form2
             PT_Font1 = Split(PT_Font(PT_I), "=")
             ' For red 9 pt Arial this builds "Red,Arial,9,3,1,0". The four style flags below then
             ' make it "Red,Arial,9,3,1,0,1,0,0,0" when only bold is set.
-            PT_ColorStr = PT_ColorStr & "," & Replace(Replace(PT_Font1(1), "True", "1"), "False", "0")
+            PT_FontStr = PT_FontStr & "," & Replace(Replace(PT_Font1(1), "True", "1"), "False", "0")
         Next
 
         ' Style flags are appended in the fixed order bold, italic, underline, strikeout.
         If FontDialog1.Font.Bold Then
-            PT_ColorStr = PT_ColorStr & "," & "1"
+            PT_FontStr = PT_FontStr & "," & "1"
         Else
-            PT_ColorStr = PT_ColorStr & "," & "0"
+            PT_FontStr = PT_FontStr & "," & "0"
         End If
 
         If FontDialog1.Font.Italic Then
-            PT_ColorStr = PT_ColorStr & "," & "1"
+            PT_FontStr = PT_FontStr & "," & "1"
         Else
-            PT_ColorStr = PT_ColorStr & "," & "0"
+            PT_FontStr = PT_FontStr & "," & "0"
         End If
 
         If FontDialog1.Font.Underline Then
-            PT_ColorStr = PT_ColorStr & "," & "1"
+            PT_FontStr = PT_FontStr & "," & "1"
         Else
-            PT_ColorStr = PT_ColorStr & "," & "0"
+            PT_FontStr = PT_FontStr & "," & "0"
         End If
 
         If FontDialog1.Font.Strikeout Then
-            PT_ColorStr = PT_ColorStr & "," & "1"
+            PT_FontStr = PT_FontStr & "," & "1"
         Else
-            PT_ColorStr = PT_ColorStr & "," & "0"
+            PT_FontStr = PT_FontStr & "," & "0"
         End If
 
         sql = "update qnbase set [" & IdStr & "]=? where [q0]=" & IdInt
         cmd = New OleDbCommand(sql, cn)
-        cmd.Parameters.AddWithValue("?", PT_ColorStr)
+        cmd.Parameters.AddWithValue("?", PT_FontStr)
         cmd.ExecuteNonQuery()
 
         cn.Close()

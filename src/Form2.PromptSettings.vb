@@ -411,7 +411,7 @@ Partial Public Class Form2
             ' The dialog result is not checked. After Cancel the dialog still holds the font and
             ' colour copied from the button, so the current values are written again unchanged.
             FontDialog1.ShowDialog()
-            Dim mysql, s1 As String
+            Dim mysql, fcol As String
             Dim mycn As New OleDbConnection
             Dim mycmd As OleDbCommand
             mycn.ConnectionString = DB_CnStr()
@@ -420,45 +420,45 @@ Partial Public Class Form2
             T90.ForeColor = FontDialog1.Color
             ' A named colour becomes just its name, such as "Red". An unnamed colour becomes
             ' "#0A141E", so the stored string always has the same fields.
-            s1 = ColorTranslator.ToHtml(FontDialog1.Color)
-            Dim A(), B() As Object
-            Dim ia As Object
+            fcol = ColorTranslator.ToHtml(FontDialog1.Color)
+            Dim fa(), fa1() As Object
+            Dim I As Object
             ' Font.ToString has the form "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
             ' GdiVerticalFont=False]". Dropping the outer brackets and splitting on commas gives
             ' five name=value pairs, and only the part after each "=" is kept.
-            A = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
-            For ia = LBound(A) To UBound(A)
-                B = Split(A(ia), "=")
+            fa = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
+            For I = LBound(fa) To UBound(fa)
+                fa1 = Split(fa(I), "=")
                 ' Only GdiVerticalFont yields True or False, and it is stored as 1 or 0. For
                 ' example, a bold red 9 pt Arial gives "Red,Arial,9,3,1,0,1,0,0,0" once the four
                 ' style flags below are added.
-                s1 = s1 & "," & Replace(Replace(B(1), "True", "1"), "False", "0")
+                fcol = fcol & "," & Replace(Replace(fa1(1), "True", "1"), "False", "0")
             Next
             ' The four style flags follow in the order Bold, Italic, Underline, Strikeout, and
             ' each flag's position in the string is fixed by this order.
             If FontDialog1.Font.Bold = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Italic = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Underline = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Strikeout = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             mysql = "update qnbase set [q90]=? where [q0]=1"
             mycmd = New OleDbCommand(mysql, mycn)
-            mycmd.Parameters.AddWithValue("@q90", s1)
+            mycmd.Parameters.AddWithValue("@q90", fcol)
             mycmd.ExecuteNonQuery()
             mycn.Close()
             mycn = Nothing
@@ -475,44 +475,44 @@ Partial Public Class Form2
             FontDialog1.Font = T94.Font
             FontDialog1.Color = T94.ForeColor
             FontDialog1.ShowDialog()
-            Dim mysql, s1 As String
+            Dim mysql, fcol As String
             Dim mycn As New OleDbConnection
             Dim mycmd As OleDbCommand
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
             T94.Font = FontDialog1.Font
             T94.ForeColor = FontDialog1.Color
-            s1 = ColorTranslator.ToHtml(FontDialog1.Color)
-            Dim A(), B() As Object
-            Dim ia As Object
-            A = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
-            For ia = LBound(A) To UBound(A)
-                B = Split(A(ia), "=")
-                s1 = s1 & "," & Replace(Replace(B(1), "True", "1"), "False", "0")
+            fcol = ColorTranslator.ToHtml(FontDialog1.Color)
+            Dim fa(), fa1() As Object
+            Dim I As Object
+            fa = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
+            For I = LBound(fa) To UBound(fa)
+                fa1 = Split(fa(I), "=")
+                fcol = fcol & "," & Replace(Replace(fa1(1), "True", "1"), "False", "0")
             Next
             If FontDialog1.Font.Bold = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Italic = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Underline = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             If FontDialog1.Font.Strikeout = True Then
-                s1 = s1 & ",1"
+                fcol = fcol & ",1"
             Else
-                s1 = s1 & ",0"
+                fcol = fcol & ",0"
             End If
             mysql = "update qnbase set [q94]=? where [q0]=1"
             mycmd = New OleDbCommand(mysql, mycn)
-            mycmd.Parameters.AddWithValue("@q94", s1)
+            mycmd.Parameters.AddWithValue("@q94", fcol)
             mycmd.ExecuteNonQuery()
             mycn.Close()
             mycn = Nothing
