@@ -544,16 +544,16 @@ Partial Public Class Form2
         If isFirstPostBack = True Then
             Dim myCommand As OleDbCommand
             Dim sqlstr As String
-            Dim msg As String
+            Dim ZhuangTai As String
             If T45.Checked = True Then
-                msg = "0"
+                ZhuangTai = "0"
             Else
-                msg = "1"
+                ZhuangTai = "1"
             End If
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            sqlstr = "update qnbase set [q45]='" + msg + "' where [q0]=1"
+            sqlstr = "update qnbase set [q45]='" + ZhuangTai + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
             myCommand.ExecuteNonQuery()
             cn.Close()
@@ -568,23 +568,23 @@ Partial Public Class Form2
         If isFirstPostBack = True Then
             Dim myCommand As OleDbCommand
             Dim sqlstr As String
-            Dim msg As String
+            Dim ZhuangTai As String
             If T46.Checked = True Then
-                msg = "0"
+                ZhuangTai = "0"
                 ' While T46 is checked, T47 and T48 cannot be edited, and their stored values stay
                 ' as they were. This enabling runs only inside the guard, so it does not track the
                 ' box while the guard is not True.
                 T47.Enabled = False
                 T48.Enabled = False
             Else
-                msg = "1"
+                ZhuangTai = "1"
                 T47.Enabled = True
                 T48.Enabled = True
             End If
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            sqlstr = "update qnbase set [q46]='" + msg + "' where [q0]=1"
+            sqlstr = "update qnbase set [q46]='" + ZhuangTai + "' where [q0]=1"
             myCommand = New OleDbCommand(sqlstr, cn)
             myCommand.ExecuteNonQuery()
             cn.Close()

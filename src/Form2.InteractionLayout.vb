@@ -174,13 +174,13 @@ Partial Public Class Form2
 
     Private Sub T57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T57.CheckedChanged
         If isFirstPostBack Then
-            Dim num As String
+            Dim ZhuangTai As String
             ' A checked box stores "0" and an unchecked one stores "1". T63, T72, T73 and T74 use
             ' the same mapping, so whatever reads these columns must match it.
             If T57.Checked Then
-                num = "0"
+                ZhuangTai = "0"
             Else
-                num = "1"
+                ZhuangTai = "1"
             End If
 
             Dim mycn As New OleDbConnection
@@ -189,7 +189,7 @@ Partial Public Class Form2
             Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q57]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", num)
+            p65.Parameters.AddWithValue("?", ZhuangTai)
             p65.ExecuteNonQuery()
 
             mycn.Close()
@@ -350,11 +350,11 @@ Partial Public Class Form2
 
     Private Sub T63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T63.CheckedChanged
         If isFirstPostBack Then
-            Dim num As String
+            Dim ZhuangTai As String
             If T63.Checked Then
-                num = "0"
+                ZhuangTai = "0"
             Else
-                num = "1"
+                ZhuangTai = "1"
             End If
 
             Dim mycn As New OleDbConnection
@@ -364,7 +364,7 @@ Partial Public Class Form2
             Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q63]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", num)
+            p65.Parameters.AddWithValue("?", ZhuangTai)
             p65.ExecuteNonQuery()
 
             mycn.Close()
@@ -649,11 +649,11 @@ Partial Public Class Form2
 
     Private Sub T72_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T72.CheckedChanged
         If isFirstPostBack Then
-            Dim num As String
+            Dim ZhuangTai As String
             If T72.Checked Then
-                num = "0"
+                ZhuangTai = "0"
             Else
-                num = "1"
+                ZhuangTai = "1"
             End If
 
             Dim mycn As New OleDbConnection
@@ -663,7 +663,7 @@ Partial Public Class Form2
             Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q72]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", num)
+            p65.Parameters.AddWithValue("?", ZhuangTai)
             p65.ExecuteNonQuery()
 
             mycn.Close()
@@ -673,11 +673,11 @@ Partial Public Class Form2
 
     Private Sub T73_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T73.CheckedChanged
         If isFirstPostBack Then
-            Dim num As String
+            Dim ZhuangTai As String
             If T73.Checked Then
-                num = "0"
+                ZhuangTai = "0"
             Else
-                num = "1"
+                ZhuangTai = "1"
             End If
 
             Dim mycn As New OleDbConnection
@@ -687,7 +687,7 @@ Partial Public Class Form2
             Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q73]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", num)
+            p65.Parameters.AddWithValue("?", ZhuangTai)
             p65.ExecuteNonQuery()
 
             mycn.Close()
@@ -697,16 +697,16 @@ Partial Public Class Form2
 
     Private Sub T74_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T74.CheckedChanged
         If isFirstPostBack Then
-            Dim num As String
+            Dim ZhuangTai As String
             If T74.Checked Then
-                num = "0"
+                ZhuangTai = "0"
                 ' Checking T74 disables T38 and T39. This only happens once the change passes the
                 ' isFirstPostBack gate, so changes made before that do not update those two boxes
                 ' here.
                 T38.Enabled = False
                 T39.Enabled = False
             Else
-                num = "1"
+                ZhuangTai = "1"
                 T38.Enabled = True
                 T39.Enabled = True
             End If
@@ -718,7 +718,7 @@ Partial Public Class Form2
             Dim p65 As OleDbCommand
             Dim str65a As String = "update qnbase set [q74]=? where [q0]=1"
             p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", num)
+            p65.Parameters.AddWithValue("?", ZhuangTai)
             p65.ExecuteNonQuery()
 
             mycn.Close()

@@ -134,16 +134,16 @@ Partial Public Class Form2
         If isFirstPostBack Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
-            Dim strSQL, isTeShu As String
+            Dim strSQL, ZhuangTai As String
             If (T30.Checked) Then
-                isTeShu = "0"
+                ZhuangTai = "0"
             Else
-                isTeShu = "1"
+                ZhuangTai = "1"
             End If
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            strSQL = "update qnbase set [q30]='" & isTeShu & "' where [q0]=1"
+            strSQL = "update qnbase set [q30]='" & ZhuangTai & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -157,16 +157,16 @@ Partial Public Class Form2
         If isFirstPostBack Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
-            Dim strSQL, isTeShu As String
+            Dim strSQL, ZhuangTai As String
             If (T31.Checked) Then
-                isTeShu = "0"
+                ZhuangTai = "0"
             Else
-                isTeShu = "1"
+                ZhuangTai = "1"
             End If
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            strSQL = "update qnbase set [q31]='" & isTeShu & "' where [q0]=1"
+            strSQL = "update qnbase set [q31]='" & ZhuangTai & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -238,16 +238,16 @@ Partial Public Class Form2
         If isFirstPostBack Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
-            Dim strSQL, isTeShu As String
+            Dim strSQL, ZhuangTai As String
             If (T34.Checked) Then
-                isTeShu = "0"
+                ZhuangTai = "0"
             Else
-                isTeShu = "1"
+                ZhuangTai = "1"
             End If
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            strSQL = "update qnbase set [q34]='" & isTeShu & "' where [q0]=1"
+            strSQL = "update qnbase set [q34]='" & ZhuangTai & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -279,18 +279,18 @@ Partial Public Class Form2
         If isFirstPostBack Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
-            Dim strSQL, isTeShu As String
+            Dim strSQL, ZhuangTai As String
             If (T36.Checked) Then
-                isTeShu = "0"
+                ZhuangTai = "0"
                 T37.Enabled = True
             Else
-                isTeShu = "1"
+                ZhuangTai = "1"
                 T37.Enabled = False
             End If
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            strSQL = "update qnbase set [q36]='" & isTeShu & "' where [q0]=1"
+            strSQL = "update qnbase set [q36]='" & ZhuangTai & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -498,16 +498,16 @@ Partial Public Class Form2
         If isFirstPostBack Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
-            Dim strSQL, isTeShu As String
+            Dim strSQL, ZhuangTai As String
             If (SR5.Checked) Then
-                isTeShu = "0"
+                ZhuangTai = "0"
             Else
-                isTeShu = "1"
+                ZhuangTai = "1"
             End If
             cn = New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            strSQL = "update shuru set [q11]='" & isTeShu & "' where [q0]=5"
+            strSQL = "update shuru set [q11]='" & ZhuangTai & "' where [q0]=5"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()

@@ -639,17 +639,17 @@ Partial Public Class Form2
     Private Sub PrintCheckedSub(ByVal NameStr As String, ByVal IdStr As String, ByVal IdInt As Integer)
         Try
             Dim PTR As CheckBox = TabPage4.Controls.Item(NameStr)
-            Dim S As String
+            Dim ZhuangTai As String
             If PTR.Checked Then
-                S = "0"
+                ZhuangTai = "0"
             Else
-                S = "1"
+                ZhuangTai = "1"
             End If
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
             Dim command As OleDbCommand
-            Dim SqlStr As String = "update qnbase set [" + IdStr + "]='" + S + "' where [q0]=" & IdInt
+            Dim SqlStr As String = "update qnbase set [" + IdStr + "]='" + ZhuangTai + "' where [q0]=" & IdInt
             command = New OleDbCommand(SqlStr, connection)
             command.ExecuteNonQuery()
             connection.Close()

@@ -10,20 +10,20 @@ Partial Public Class Form2
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
-        Dim qrq As String
+        Dim ZhuangTai As String
         ' Checked is stored as "0" and unchecked as "1". Every switch on this form uses this
         ' mapping.
         If T76.Checked = True Then
-            qrq = "0"
+            ZhuangTai = "0"
         Else
-            qrq = "1"
+            ZhuangTai = "1"
         End If
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
         ' Every setting is a column of the single row with q0 = 1. If that row is missing, the
         ' update changes nothing and no error is raised.
-        mysql = "update qnbase set [q76]='" & qrq & "' where [q0]=1"
+        mysql = "update qnbase set [q76]='" & ZhuangTai & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
         mycn.Close()
@@ -150,16 +150,16 @@ Partial Public Class Form2
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
-        Dim qrq As String
+        Dim ZhuangTai As String
         If T82.Checked = True Then
-            qrq = "0"
+            ZhuangTai = "0"
         Else
-            qrq = "1"
+            ZhuangTai = "1"
         End If
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mysql = "update qnbase set [q82]='" & qrq & "' where [q0]=1"
+        mysql = "update qnbase set [q82]='" & ZhuangTai & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
         mycn.Close()
@@ -371,16 +371,16 @@ Partial Public Class Form2
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
-        Dim qrq As String
+        Dim ZhuangTai As String
         If T88.Checked = True Then
-            qrq = "0"
+            ZhuangTai = "0"
         Else
-            qrq = "1"
+            ZhuangTai = "1"
         End If
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mysql = "update qnbase set [q88]='" & qrq & "' where [q0]=1"
+        mysql = "update qnbase set [q88]='" & ZhuangTai & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
         mycn.Close()
@@ -583,16 +583,16 @@ Partial Public Class Form2
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
-        Dim qrq As String
+        Dim ZhuangTai As String
         If T93.Checked = True Then
-            qrq = "0"
+            ZhuangTai = "0"
         Else
-            qrq = "1"
+            ZhuangTai = "1"
         End If
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mysql = "update qnbase set [q93]='" & qrq & "' where [q0]=1"
+        mysql = "update qnbase set [q93]='" & ZhuangTai & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
         mycn.Close()
@@ -660,16 +660,16 @@ Partial Public Class Form2
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
-        Dim qrq As String
+        Dim ZhuangTai As String
         If T97.Checked = True Then
-            qrq = "0"
+            ZhuangTai = "0"
         Else
-            qrq = "1"
+            ZhuangTai = "1"
         End If
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mysql = "update qnbase set [q97]='" & qrq & "' where [q0]=1"
+        mysql = "update qnbase set [q97]='" & ZhuangTai & "' where [q0]=1"
         mycmd = New OleDbCommand(mysql, mycn)
         mycmd.ExecuteNonQuery()
         mycn.Close()

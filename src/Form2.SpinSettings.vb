@@ -478,20 +478,20 @@ Partial Public Class Form2
 
 	Private Sub T22_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T22.CheckedChanged
 		If isFirstPostBack Then
-			Dim ss1 As String
+			Dim ZhuangTai As String
 			' A ticked box is stored as "0" and an unticked one as "1". Readers of q22, q27 and
 			' shuru.q11 must keep this inverted meaning.
 			If T22.Checked Then
-				ss1 = "0"
+				ZhuangTai = "0"
 			Else
-				ss1 = "1"
+				ZhuangTai = "1"
 			End If
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
 			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
-			strCmd1 = "update qnbase set [q22]='" & ss1 & "' where [q0]=1"
+			strCmd1 = "update qnbase set [q22]='" & ZhuangTai & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
 			com1.ExecuteNonQuery() '执行
 			Cn.Close()
@@ -501,18 +501,18 @@ Partial Public Class Form2
 
 	Private Sub T27_CheckedChanged(sender As Object, e As EventArgs) Handles T27.CheckedChanged
 		If isFirstPostBack Then
-			Dim ss1 As String
+			Dim ZhuangTai As String
 			If T27.Checked Then
-				ss1 = "0"
+				ZhuangTai = "0"
 			Else
-				ss1 = "1"
+				ZhuangTai = "1"
 			End If
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
 			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
-			strCmd1 = "update qnbase set [q27]='" & ss1 & "' where [q0]=1"
+			strCmd1 = "update qnbase set [q27]='" & ZhuangTai & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
 			com1.ExecuteNonQuery() '执行
 			Cn.Close()
@@ -523,11 +523,11 @@ Partial Public Class Form2
 
 	Private Sub SR1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR1.CheckedChanged
 		If isFirstPostBack Then
-			Dim ss1 As String
+			Dim ZhuangTai As String
 			If SR1.Checked Then
-				ss1 = "0"
+				ZhuangTai = "0"
 			Else
-				ss1 = "1"
+				ZhuangTai = "1"
 			End If
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
@@ -535,7 +535,7 @@ Partial Public Class Form2
 			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
 			' SR1 to SR4 write the same column in shuru rows 1 to 4 respectively.
-			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=1"
+			strCmd1 = "update shuru set [q11]='" & ZhuangTai & "' where [q0]=1"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
 			com1.ExecuteNonQuery() '执行
 			Cn.Close()
@@ -545,18 +545,18 @@ Partial Public Class Form2
 
 	Private Sub SR2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR2.CheckedChanged
 		If isFirstPostBack Then
-			Dim ss1 As String
+			Dim ZhuangTai As String
 			If SR2.Checked Then
-				ss1 = "0"
+				ZhuangTai = "0"
 			Else
-				ss1 = "1"
+				ZhuangTai = "1"
 			End If
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
 			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
-			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=2"
+			strCmd1 = "update shuru set [q11]='" & ZhuangTai & "' where [q0]=2"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
 			com1.ExecuteNonQuery() '执行
 			Cn.Close()
@@ -566,18 +566,18 @@ Partial Public Class Form2
 
 	Private Sub SR3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR3.CheckedChanged
 		If isFirstPostBack Then
-			Dim ss1 As String
+			Dim ZhuangTai As String
 			If SR3.Checked Then
-				ss1 = "0"
+				ZhuangTai = "0"
 			Else
-				ss1 = "1"
+				ZhuangTai = "1"
 			End If
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
 			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
-			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=3"
+			strCmd1 = "update shuru set [q11]='" & ZhuangTai & "' where [q0]=3"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
 			com1.ExecuteNonQuery() '执行
 			Cn.Close()
@@ -587,18 +587,18 @@ Partial Public Class Form2
 
 	Private Sub SR4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR4.CheckedChanged
 		If isFirstPostBack Then
-			Dim ss1 As String
+			Dim ZhuangTai As String
 			If SR4.Checked Then
-				ss1 = "0"
+				ZhuangTai = "0"
 			Else
-				ss1 = "1"
+				ZhuangTai = "1"
 			End If
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
 			Dim com1 As OleDbCommand '安排好命令
 			Dim strCmd1 As String
-			strCmd1 = "update shuru set [q11]='" & ss1 & "' where [q0]=4"
+			strCmd1 = "update shuru set [q11]='" & ZhuangTai & "' where [q0]=4"
 			com1 = New OleDbCommand(strCmd1, Cn) '传递SQL语句和Connection实例
 			com1.ExecuteNonQuery() '执行
 			Cn.Close()
