@@ -200,31 +200,31 @@ Partial Public Class Form2
             cn.ConnectionString = DB_CnStr()
             cn.Open()
             Dim strSQL As String
-            Dim isTeShu As Integer
+            Dim num As Integer
             ' Text that is not numeric or is below zero becomes 1, both in the box and in q33.
             ' Clearing the box, or typing a lone "-", puts "1" back at once.
             If (IsDBNull(T33.Text)) Then
-                isTeShu = 1
+                num = 1
                 ' Setting Text here raises TextChanged again. That nested pass saves "1" before
                 ' this one does. Assigning text equal to the current text raises no further event,
                 ' so it stops there.
                 T33.Text = 1
 
             ElseIf (Not (ZhengShu(T33.Text))) Then
-                isTeShu = 1
+                num = 1
                 T33.Text = 1
             ElseIf (CDbl(T33.Text) < 0) Then
-                isTeShu = 1
+                num = 1
                 T33.Text = 1
             Else
                 ' Rounding uses banker's rounding: "2.5" gives 2, "3.5" gives 4, "0.4" gives 0, so
                 ' zero is accepted while negatives are not. Because this runs per keystroke,
                 ' typing "12." is cut back to "12". Text beyond the Integer range fails ZhengShu
                 ' above and becomes 1.
-                isTeShu = CType(T33.Text, Integer)
+                num = CType(T33.Text, Integer)
                 T33.Text = CType(T33.Text, Integer)
             End If
-            strSQL = "update qnbase set [q33]='" & isTeShu & "' where [q0]=1"
+            strSQL = "update qnbase set [q33]='" & num & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -308,22 +308,22 @@ Partial Public Class Form2
             cn.ConnectionString = DB_CnStr()
             cn.Open()
             Dim strSQL As String
-            Dim isTeShu As Integer
+            Dim num As Integer
             If (IsDBNull(T37.Text)) Then
-                isTeShu = 5
+                num = 5
                 T37.Text = 5
 
             ElseIf (Not (ZhengShu(T37.Text))) Then
-                isTeShu = 5
+                num = 5
                 T37.Text = 5
             ElseIf (CDbl(T37.Text) < 0) Then
-                isTeShu = 5
+                num = 5
                 T37.Text = 5
             Else
-                isTeShu = CType(T37.Text, Integer)
+                num = CType(T37.Text, Integer)
                 T37.Text = CType(T37.Text, Integer)
             End If
-            strSQL = "update qnbase set [q37]='" & isTeShu & "' where [q0]=1"
+            strSQL = "update qnbase set [q37]='" & num & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
             cn.Close()
@@ -341,19 +341,19 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = T38.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = ""
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = ""
+            Dim numtxt As String
+            numtxt = T38.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = ""
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = ""
             Else
                 ' The rounded Integer is assigned back into a String, so the column receives its
                 ' digits as text. An empty value is stored as ''.
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
             ' Changing Text re-enters this handler once, with the normalised text.
-            T38.Text = isTeShu
+            T38.Text = numtxt
             Dim strSQL As String = "update qnbase set [q38]='" & T38.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -370,16 +370,16 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = T39.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = ""
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = ""
+            Dim numtxt As String
+            numtxt = T39.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = ""
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = ""
             Else
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
-            T39.Text = isTeShu
+            T39.Text = numtxt
             Dim strSQL As String = "update qnbase set [q39]='" & T39.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -396,16 +396,16 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = T40.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = ""
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = ""
+            Dim numtxt As String
+            numtxt = T40.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = ""
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = ""
             Else
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
-            T40.Text = isTeShu
+            T40.Text = numtxt
             Dim strSQL As String = "update qnbase set [q40]='" & T40.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -422,16 +422,16 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = T41.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = ""
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = ""
+            Dim numtxt As String
+            numtxt = T41.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = ""
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = ""
             Else
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
-            T41.Text = isTeShu
+            T41.Text = numtxt
             Dim strSQL As String = "update qnbase set [q41]='" & T41.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -448,16 +448,16 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = T42.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = ""
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = ""
+            Dim numtxt As String
+            numtxt = T42.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = ""
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = ""
             Else
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
-            T42.Text = isTeShu
+            T42.Text = numtxt
             Dim strSQL As String = "update qnbase set [q42]='" & T42.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -474,16 +474,16 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = T43.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = ""
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = ""
+            Dim numtxt As String
+            numtxt = T43.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = ""
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = ""
             Else
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
-            T43.Text = isTeShu
+            T43.Text = numtxt
             Dim strSQL As String = "update qnbase set [q43]='" & T43.Text & "' where [q0]=1"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
@@ -541,19 +541,19 @@ Partial Public Class Form2
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            Dim isTeShu As String
-            isTeShu = SR5b.Text
-            If (IsDBNull(isTeShu)) Then
-                isTeShu = 5
-            ElseIf (Not (ZhengShu(isTeShu))) Then
-                isTeShu = 5
-            ElseIf (CDbl(isTeShu) < 0) Then
-                isTeShu = 5
+            Dim numtxt As String
+            numtxt = SR5b.Text
+            If (IsDBNull(numtxt)) Then
+                numtxt = 5
+            ElseIf (Not (ZhengShu(numtxt))) Then
+                numtxt = 5
+            ElseIf (CDbl(numtxt) < 0) Then
+                numtxt = 5
             Else
-                isTeShu = CType(isTeShu, Integer)
+                numtxt = CType(numtxt, Integer)
             End If
             ' This assignment re-enters the handler once when the text changes, as in T33.
-            SR5b.Text = isTeShu
+            SR5b.Text = numtxt
             Dim strSQL As String = "update shuru set [q9]='" & SR5b.Text & "' where [q0]=5"
             cmd = New System.Data.OleDb.OleDbCommand(strSQL, cn)
             cmd.ExecuteNonQuery()
