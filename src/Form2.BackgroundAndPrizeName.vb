@@ -135,19 +135,19 @@ Partial Public Class Form2
         Cmd = New Data.OleDb.OleDbCommand("select * from jiangxiang where Q0=?", Con)
         Cmd.Parameters.AddWithValue("?", ComboBox1.SelectedValue)
 
-        Dim SqlDataRow As Data.OleDb.OleDbDataReader
-        SqlDataRow = Cmd.ExecuteReader
+        Dim reader As Data.OleDb.OleDbDataReader
+        reader = Cmd.ExecuteReader
         ' A missing row and a null Q7 both leave ComboBox2 empty.
-        If SqlDataRow.Read() Then
-            If IsDBNull(SqlDataRow("Q7")) Then
+        If reader.Read() Then
+            If IsDBNull(reader("Q7")) Then
                 Me.ComboBox2.Text = ""
             Else
-                Me.ComboBox2.Text = SqlDataRow("Q7")
+                Me.ComboBox2.Text = reader("Q7")
             End If
         Else
             Me.ComboBox2.Text = ""
         End If
-        SqlDataRow.Close()
+        reader.Close()
 
         Con.Close()
         Con = Nothing

@@ -20,9 +20,9 @@ Partial Public Class Form2
             ' The dialog result is not checked. Font and Color were preset from the button, so
             ' Cancel leaves them unchanged and the button's current style is written again.
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             ' The button takes the new style before the database write. If the update then fails,
             ' the button and the stored row differ.
             Me.SR3d.Font = Me.FontDialog1.Font
@@ -79,14 +79,14 @@ Partial Public Class Form2
             ' Row q0=3 is level 3. Column q2 holds the level label style, q3 the count label
             ' style, and q4 the entered number.
             strSql = "update shuru set [q2]=? where [q0]=3" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             ' OleDb binds "?" by position, not by name, so parameters must be added in placeholder
             ' order.
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -104,9 +104,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR4d.Font
             Me.FontDialog1.Color = Me.SR4d.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR4d.Font = Me.FontDialog1.Font
             Me.SR4d.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -146,12 +146,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q2]=? where [q0]=4" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -165,9 +165,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR5d.Font
             Me.FontDialog1.Color = Me.SR5d.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR5d.Font = Me.FontDialog1.Font
             Me.SR5d.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -207,12 +207,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q2]=? where [q0]=5" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -228,9 +228,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR1e.Font
             Me.FontDialog1.Color = Me.SR1e.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR1e.Font = Me.FontDialog1.Font
             Me.SR1e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -271,12 +271,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=1" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -290,9 +290,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR2e.Font
             Me.FontDialog1.Color = Me.SR2e.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR2e.Font = Me.FontDialog1.Font
             Me.SR2e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -333,12 +333,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=2" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -352,9 +352,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR3e.Font
             Me.FontDialog1.Color = Me.SR3e.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR3e.Font = Me.FontDialog1.Font
             Me.SR3e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -397,12 +397,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=3" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -416,9 +416,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR4e.Font
             Me.FontDialog1.Color = Me.SR4e.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR4e.Font = Me.FontDialog1.Font
             Me.SR4e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -460,12 +460,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=4" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -479,9 +479,9 @@ Partial Public Class Form2
             Me.FontDialog1.Font = Me.SR5e.Font
             Me.FontDialog1.Color = Me.SR5e.ForeColor
             Me.FontDialog1.ShowDialog()
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Me.SR5e.Font = Me.FontDialog1.Font
             Me.SR5e.ForeColor = Me.FontDialog1.Color
             Dim fcol As String
@@ -523,12 +523,12 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q3]=? where [q0]=5" '事件
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", fcol)
             olecmd.ExecuteNonQuery()
 
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "请关闭抽奖界面后重试。" & vbCrLf & vbCrLf & LianXi)
         End Try
@@ -544,9 +544,9 @@ Partial Public Class Form2
     Private Sub SR1f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR1f.TextChanged
         ' While isFirstPostBack is False, text changes are neither turned into numbers nor stored.
         If isFirstPostBack Then
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Dim num As String
             num = Me.SR1f.Text
             If IsDBNull(num) Then
@@ -570,13 +570,13 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=1" '项目名称
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             ' The box text is stored rather than num, so the value saved is exactly what the box
             ' now shows.
             olecmd.Parameters.AddWithValue("?", Me.SR1f.Text)
             olecmd.ExecuteNonQuery()
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         End If
     End Sub
 
@@ -585,9 +585,9 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub SR2f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR2f.TextChanged
         If isFirstPostBack Then
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Dim num As String
             num = Me.SR2f.Text
             If IsDBNull(num) Then
@@ -603,11 +603,11 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=2" '项目名称
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", Me.SR2f.Text)
             olecmd.ExecuteNonQuery()
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         End If
     End Sub
 
@@ -616,9 +616,9 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub SR3f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR3f.TextChanged
         If isFirstPostBack Then
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Dim num As String
             num = Me.SR3f.Text
             If IsDBNull(num) Then
@@ -634,11 +634,11 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=3" '项目名称
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", Me.SR3f.Text)
             olecmd.ExecuteNonQuery()
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         End If
     End Sub
 
@@ -647,9 +647,9 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub SR4f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR4f.TextChanged
         If isFirstPostBack Then
-            Dim cnstr As New OleDbConnection
-            cnstr.ConnectionString = DB_CnStr()
-            cnstr.Open()
+            Dim cn As New OleDbConnection
+            cn.ConnectionString = DB_CnStr()
+            cn.Open()
             Dim num As String
             num = Me.SR4f.Text
             If IsDBNull(num) Then
@@ -665,11 +665,11 @@ Partial Public Class Form2
             Dim olecmd As OleDbCommand
             Dim strSql As String
             strSql = "update shuru set [q4]=? where [q0]=4" '项目名称
-            olecmd = New OleDbCommand(strSql, cnstr)
+            olecmd = New OleDbCommand(strSql, cn)
             olecmd.Parameters.AddWithValue("?", Me.SR4f.Text)
             olecmd.ExecuteNonQuery()
-            cnstr.Close()
-            cnstr = Nothing
+            cn.Close()
+            cn = Nothing
         End If
     End Sub
 

@@ -41,15 +41,15 @@ Partial Public Class Form2
             ' differs, setting Text raises TextChanged again, so the nested call saves the same
             ' value before this one does.
             T54.Text = numtxt
-            Dim p3 As OleDbCommand
+            Dim cmd As OleDbCommand
             ' All settings sit in one row of qnbase, the one with q0 = 1. Each TNN control writes
             ' column qNN.
-            Dim stra As String = "update qnbase set [q54]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
+            Dim strSQL As String = "update qnbase set [q54]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
             ' OLE DB fills "?" placeholders by position, not by name, so this single parameter
             ' goes to the only placeholder.
-            p3.Parameters.AddWithValue("?", T54.Text)
-            p3.ExecuteNonQuery()
+            cmd.Parameters.AddWithValue("?", T54.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -75,11 +75,11 @@ Partial Public Class Form2
                 End If
             End If
             T55.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q55]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T55.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q55]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T55.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -105,11 +105,11 @@ Partial Public Class Form2
                 End If
             End If
             T56.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q56]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T56.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q56]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T56.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -186,11 +186,11 @@ Partial Public Class Form2
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
-            Dim p65 As OleDbCommand
-            Dim str65a As String = "update qnbase set [q57]=? where [q0]=1"
-            p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", ZhuangTai)
-            p65.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q57]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", ZhuangTai)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -256,11 +256,11 @@ Partial Public Class Form2
                 End If
             End If
             T59.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q59]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T59.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q59]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T59.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -283,11 +283,11 @@ Partial Public Class Form2
                 End If
             End If
             T60.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q60]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T60.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q60]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T60.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -310,11 +310,11 @@ Partial Public Class Form2
                 End If
             End If
             T61.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q61]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T61.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q61]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T61.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -337,11 +337,11 @@ Partial Public Class Form2
                 End If
             End If
             T62.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q62]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T62.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q62]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T62.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -361,11 +361,11 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As OleDbCommand
-            Dim str65a As String = "update qnbase set [q63]=? where [q0]=1"
-            p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", ZhuangTai)
-            p65.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q63]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", ZhuangTai)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -428,11 +428,11 @@ Partial Public Class Form2
                 str64 = str64 & ",0"
             End If
 
-            Dim p65 As OleDbCommand
-            Dim str65a As String = "update qnbase set [q64]=? where [q0]=1"
-            p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", str64)
-            p65.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q64]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", str64)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -458,11 +458,11 @@ Partial Public Class Form2
                 End If
             End If
             T65.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q65]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T65.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q65]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T65.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -485,11 +485,11 @@ Partial Public Class Form2
                 End If
             End If
             T66.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q66]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T66.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q66]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T66.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -555,11 +555,11 @@ Partial Public Class Form2
                 End If
             End If
             T68.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q68]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T68.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q68]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T68.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -582,11 +582,11 @@ Partial Public Class Form2
                 End If
             End If
             T69.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q69]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T69.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q69]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T69.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -609,11 +609,11 @@ Partial Public Class Form2
                 End If
             End If
             T70.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q70]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T70.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q70]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T70.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -636,11 +636,11 @@ Partial Public Class Form2
                 End If
             End If
             T71.Text = numtxt
-            Dim p3 As OleDbCommand
-            Dim stra As String = "update qnbase set [q71]=? where [q0]=1"
-            p3 = New OleDbCommand(stra, mycn)
-            p3.Parameters.AddWithValue("?", T71.Text)
-            p3.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q71]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", T71.Text)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -660,11 +660,11 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As OleDbCommand
-            Dim str65a As String = "update qnbase set [q72]=? where [q0]=1"
-            p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", ZhuangTai)
-            p65.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q72]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", ZhuangTai)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -684,11 +684,11 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As OleDbCommand
-            Dim str65a As String = "update qnbase set [q73]=? where [q0]=1"
-            p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", ZhuangTai)
-            p65.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q73]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", ZhuangTai)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing
@@ -715,11 +715,11 @@ Partial Public Class Form2
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
 
-            Dim p65 As OleDbCommand
-            Dim str65a As String = "update qnbase set [q74]=? where [q0]=1"
-            p65 = New OleDbCommand(str65a, mycn)
-            p65.Parameters.AddWithValue("?", ZhuangTai)
-            p65.ExecuteNonQuery()
+            Dim cmd As OleDbCommand
+            Dim strSQL As String = "update qnbase set [q74]=? where [q0]=1"
+            cmd = New OleDbCommand(strSQL, mycn)
+            cmd.Parameters.AddWithValue("?", ZhuangTai)
+            cmd.ExecuteNonQuery()
 
             mycn.Close()
             mycn = Nothing

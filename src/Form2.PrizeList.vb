@@ -68,15 +68,15 @@ Partial Public Class Form2
             AddHandler txt2.TextChanged, AddressOf JX2_TextChanged
             AddHandler txt2.GotFocus, AddressOf JX2_GotFocus
 
-            Dim txt3 As New Button
-            txt3.Name = "JX3_" & reader("Q0")
-            txt3.Text = "声"
-            txt3.Width = "25"
-            txt3.Height = "25"
+            Dim btn3 As New Button
+            btn3.Name = "JX3_" & reader("Q0")
+            btn3.Text = "声"
+            btn3.Width = "25"
+            btn3.Height = "25"
             ' A NULL Q3 becomes an empty tooltip through DBNull.ToString.
-            ToolTip1.SetToolTip(txt3, reader("Q3").ToString)
-            txt3.Location = New System.Drawing.Point(260, 30 * i)
-            AddHandler txt3.Click, AddressOf JX3_click
+            ToolTip1.SetToolTip(btn3, reader("Q3").ToString)
+            btn3.Location = New System.Drawing.Point(260, 30 * i)
+            AddHandler btn3.Click, AddressOf JX3_click
 
             Dim txt4 As New TextBox
             txt4.Name = "JX4_" & reader("Q0")
@@ -156,24 +156,24 @@ Partial Public Class Form2
             AddHandler pnl11.Click, AddressOf JX11_click
 
 
-            Dim btn88 As New Button
-            btn88.Name = "JXDel_" & reader("Q0")
-            btn88.Text = "删"
-            btn88.Width = "25"
-            btn88.Height = "25"
-            btn88.Location = New System.Drawing.Point(505, 30 * i)
-            AddHandler btn88.Click, AddressOf JXDel_click
+            Dim btnDel As New Button
+            btnDel.Name = "JXDel_" & reader("Q0")
+            btnDel.Text = "删"
+            btnDel.Width = "25"
+            btnDel.Height = "25"
+            btnDel.Location = New System.Drawing.Point(505, 30 * i)
+            AddHandler btnDel.Click, AddressOf JXDel_click
 
 
             Panel1.Controls.Add(txt0)
             Panel1.Controls.Add(txt1)
             Panel1.Controls.Add(txt2)
-            Panel1.Controls.Add(txt3)
+            Panel1.Controls.Add(btn3)
             Panel1.Controls.Add(txt4)
             Panel1.Controls.Add(txt5)
             Panel1.Controls.Add(txt6)
             Panel1.Controls.Add(pnl11)
-            Panel1.Controls.Add(btn88)
+            Panel1.Controls.Add(btnDel)
 
             ToolTip1.SetToolTip(txt6, txt6.Text)
         End While

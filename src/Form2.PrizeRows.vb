@@ -223,10 +223,10 @@ Partial Public Class Form2
         Dim conn1 As OleDbConnection
         Dim rsg As OleDbDataReader
         Dim i As Integer
-        Dim Jx3Total As Integer
+        Dim Jx4Total As Integer
         ' Does nothing until ShowJXGLbool is set.
         If ShowJXGLbool Then
-            Jx3Total = ZJS()
+            Jx4Total = ZJS()
             conn1 = New OleDbConnection
             conn1.ConnectionString = DB_CnStr()
             conn1.Open()
@@ -256,8 +256,8 @@ Partial Public Class Form2
                 ' The share is taken from the count box, after any mirroring, over ZJS(). For
                 ' example, 3 out of 8 gives 37.5%. A total of 0 shows "0%" instead of dividing by
                 ' zero.
-                If Jx3Total > 0 Then
-                    Panel1.Controls.Item("JX6_" & rsg("Q0")).text = Math.Round(CInt(Panel1.Controls.Item("JX4_" & rsg("Q0")).Text) / Jx3Total * 100, 2) & "%"    '中奖概率
+                If Jx4Total > 0 Then
+                    Panel1.Controls.Item("JX6_" & rsg("Q0")).text = Math.Round(CInt(Panel1.Controls.Item("JX4_" & rsg("Q0")).Text) / Jx4Total * 100, 2) & "%"    '中奖概率
                 Else
                     Panel1.Controls.Item("JX6_" & rsg("Q0")).text = "0%"
                 End If
