@@ -170,13 +170,11 @@ Partial Public Class Form2
 			DanCiJiaoDu = 1
 		End If
 		XJiaoDu = XJiaoDu + DanCiJiaoDu
-		Dim tm As Double
-		tm = DanCiJiaoDu
 		' The rotation is added to gr's existing transform, so each tick turns by the step only
 		' and the transform keeps the running angle. Moving the origin to the bitmap centre and
 		' back turns the wheel about its middle.
 		gr.TranslateTransform(bmpsize / 2, bmpsize / 2)
-		gr.RotateTransform(tm)
+		gr.RotateTransform(DanCiJiaoDu)
 		gr.TranslateTransform(-bmpsize / 2, -bmpsize / 2)
 		' The same bitmap is redrawn every tick, so it is cleared first or earlier frames would
 		' show through.
@@ -202,11 +200,10 @@ Partial Public Class Form2
 			' This turns straight to JJiaoDu in one step with no animation. SJiaoDu is updated so
 			' the next rotation is again relative.
 			DanCiJiaoDu = JJiaoDu - SJiaoDu
-			Dim tm As Double = DanCiJiaoDu
 			SJiaoDu = JJiaoDu
 
 			gr.TranslateTransform(bmpsize / 2, bmpsize / 2)
-			gr.RotateTransform(tm)
+			gr.RotateTransform(DanCiJiaoDu)
 			gr.TranslateTransform(-bmpsize / 2, -bmpsize / 2)
 			gr.Clear(Color.Transparent)
 			gr.DrawImage(PzzSave, po.X, po.Y)

@@ -127,7 +127,7 @@ Public Class Form5
                 xC = xC & vbCrLf
             Next
             ' Encoding.UTF8 writes a byte-order mark, which lets Excel read the Chinese text.
-            Dim objWriter As New StreamWriter(SaveFileDialog1.FileName.ToString, False, System.Text.Encoding.UTF8)
+            Dim objWriter As New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
             objWriter.Write(xC)
             objWriter.Close()
             objWriter.Dispose()
