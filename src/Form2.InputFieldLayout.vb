@@ -4,9 +4,9 @@ Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
     Private Sub SR5f_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR5f.TextChanged
-        ' Nothing is read or written unless isFirstPostBack is True, so Text set from code while
+        ' Nothing is read or written unless isLoaded is True, so Text set from code while
         ' it is not True changes no row. The same guard heads every handler below.
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -48,7 +48,7 @@ Partial Public Class Form2
     ''' digit.
     ''' </summary>
     Private Sub SR1g_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR1g.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -72,7 +72,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR2g_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR2g.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -96,7 +96,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR3g_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR3g.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -120,7 +120,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR4g_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR4g.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -144,7 +144,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR5g_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR5g.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -171,7 +171,7 @@ Partial Public Class Form2
     ''' Same steps. The h fields write column q6, in the row given by their digit.
     ''' </summary>
     Private Sub SR1h_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR1h.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -195,7 +195,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR2h_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR2h.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -219,7 +219,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR3h_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR3h.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -243,7 +243,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR4h_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR4h.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -267,7 +267,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR5h_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR5h.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -294,7 +294,7 @@ Partial Public Class Form2
     ''' Same steps. The i fields write column q7, in the row given by their digit.
     ''' </summary>
     Private Sub SR1i_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR1i.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -318,7 +318,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR2i_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR2i.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -342,7 +342,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR3i_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR3i.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -366,7 +366,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR4i_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR4i.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -390,7 +390,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR5i_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR5i.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -417,7 +417,7 @@ Partial Public Class Form2
     ''' Same steps. The j fields write column q12, in the row given by their digit.
     ''' </summary>
     Private Sub SR1j_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR1j.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -441,7 +441,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR2j_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR2j.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -465,7 +465,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR3j_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR3j.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -489,7 +489,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR4j_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR4j.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -513,7 +513,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub SR5j_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SR5j.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -541,7 +541,7 @@ Partial Public Class Form2
     ''' "1".
     ''' </summary>
     Private Sub T45_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T45.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim myCommand As OleDbCommand
             Dim sqlstr As String
             Dim ZhuangTai As String
@@ -565,7 +565,7 @@ Partial Public Class Form2
     ''' Same storing rule as T45, writing q46: checked stores "0", cleared stores "1".
     ''' </summary>
     Private Sub T46_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T46.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim myCommand As OleDbCommand
             Dim sqlstr As String
             Dim ZhuangTai As String
@@ -596,7 +596,7 @@ Partial Public Class Form2
     ''' Same clean-and-store steps as the shuru fields, writing q47 of qnbase row 1.
     ''' </summary>
     Private Sub T47_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T47.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -623,7 +623,7 @@ Partial Public Class Form2
     ''' Same clean-and-store steps, writing q48 of qnbase row 1.
     ''' </summary>
     Private Sub T48_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T48.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -710,7 +710,7 @@ Partial Public Class Form2
     ''' Same clean-and-store steps, writing q50 of qnbase row 1.
     ''' </summary>
     Private Sub T50_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T50.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -737,7 +737,7 @@ Partial Public Class Form2
     ''' Same clean-and-store steps, writing q51 of qnbase row 1.
     ''' </summary>
     Private Sub T51_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T51.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -764,7 +764,7 @@ Partial Public Class Form2
     ''' Same clean-and-store steps, writing q53 of qnbase row 1.
     ''' </summary>
     Private Sub T53_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T53.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()

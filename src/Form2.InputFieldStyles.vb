@@ -542,8 +542,8 @@ Partial Public Class Form2
     ''' the box and stores it as text in shuru.q4, row 1.
     ''' </summary>
     Private Sub SR1f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR1f.TextChanged
-        ' While isFirstPostBack is False, text changes are neither turned into numbers nor stored.
-        If isFirstPostBack Then
+        ' While isLoaded is False, text changes are neither turned into numbers nor stored.
+        If isLoaded Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -584,7 +584,7 @@ Partial Public Class Form2
     ''' This is the same handling as SR1f_TextChanged for row 2.
     ''' </summary>
     Private Sub SR2f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR2f.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -615,7 +615,7 @@ Partial Public Class Form2
     ''' This is the same handling as SR1f_TextChanged for row 3.
     ''' </summary>
     Private Sub SR3f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR3f.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
@@ -646,7 +646,7 @@ Partial Public Class Form2
     ''' This is the same handling as SR1f_TextChanged for row 4.
     ''' </summary>
     Private Sub SR4f_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SR4f.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cn As New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()

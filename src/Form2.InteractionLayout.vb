@@ -16,10 +16,10 @@ Partial Public Class Form2
     ''' Keeps T54 a whole number or empty and saves it to q54 on each change.
     ''' </summary>
     Private Sub T54_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T54.TextChanged
-        ' Nothing is saved while isFirstPostBack is False, so setting control values in code
+        ' Nothing is saved while isLoaded is False, so setting control values in code
         ' before it is turned on writes nothing. Every TextChanged and CheckedChanged handler in
         ' this region shares this gate.
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -60,7 +60,7 @@ Partial Public Class Form2
     ''' Same cleaning and save as T54, into q55.
     ''' </summary>
     Private Sub T55_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T55.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -90,7 +90,7 @@ Partial Public Class Form2
     ''' Same cleaning and save as T54, into q56.
     ''' </summary>
     Private Sub T56_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T56.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -173,7 +173,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T57.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim ZhuangTai As String
             ' A checked box stores "0" and an unchecked one stores "1". T63, T72, T73 and T74 use
             ' the same mapping, so whatever reads these columns must match it.
@@ -241,7 +241,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T59_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T59.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -268,7 +268,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T60_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T60.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -295,7 +295,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T61_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T61.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -322,7 +322,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T62_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T62.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -349,7 +349,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T63.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim ZhuangTai As String
             If T63.Checked Then
                 ZhuangTai = "0"
@@ -443,7 +443,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T65_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T65.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -470,7 +470,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T66_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T66.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -540,7 +540,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T68_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T68.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -567,7 +567,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T69_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T69.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -594,7 +594,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T70_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T70.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -621,7 +621,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T71_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T71.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim mycn As New OleDbConnection
             mycn.ConnectionString = DB_CnStr()
             mycn.Open()
@@ -648,7 +648,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T72_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T72.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim ZhuangTai As String
             If T72.Checked Then
                 ZhuangTai = "0"
@@ -672,7 +672,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T73_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T73.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim ZhuangTai As String
             If T73.Checked Then
                 ZhuangTai = "0"
@@ -696,12 +696,12 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T74_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T74.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim ZhuangTai As String
             If T74.Checked Then
                 ZhuangTai = "0"
                 ' Checking T74 disables T38 and T39. This only happens once the change passes the
-                ' isFirstPostBack gate, so changes made before that do not update those two boxes
+                ' isLoaded gate, so changes made before that do not update those two boxes
                 ' here.
                 T38.Enabled = False
                 T39.Enabled = False

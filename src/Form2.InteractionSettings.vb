@@ -7,7 +7,7 @@ Partial Public Class Form2
     ''' keystroke, empty text included.
     ''' </summary>
     Private Sub SR2a_TextChanged(sender As System.Object, e As System.EventArgs) Handles SR2a.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -24,7 +24,7 @@ Partial Public Class Form2
     ''' Same as SR2a, for row 3.
     ''' </summary>
     Private Sub SR3a_TextChanged(sender As System.Object, e As System.EventArgs) Handles SR3a.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -41,7 +41,7 @@ Partial Public Class Form2
     ''' Same as SR2a, for row 4.
     ''' </summary>
     Private Sub SR4a_TextChanged(sender As System.Object, e As System.EventArgs) Handles SR4a.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -61,7 +61,7 @@ Partial Public Class Form2
     ''' q8 of row 1. Editing the text of an editable box without picking an item saves nothing.
     ''' </summary>
     Private Sub SR1c_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SR1c.SelectedIndexChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -78,7 +78,7 @@ Partial Public Class Form2
     ''' Same as SR1c, for row 2.
     ''' </summary>
     Private Sub SR2c_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SR2c.SelectedIndexChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -95,7 +95,7 @@ Partial Public Class Form2
     ''' Same as SR1c, for row 3.
     ''' </summary>
     Private Sub SR3c_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SR3c.SelectedIndexChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -112,7 +112,7 @@ Partial Public Class Form2
     ''' Same as SR1c, for row 4.
     ''' </summary>
     Private Sub SR4c_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SR4c.SelectedIndexChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -131,7 +131,7 @@ Partial Public Class Form2
     ''' must treat "0" as on.
     ''' </summary>
     Private Sub T30_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles T30.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
             Dim strSQL, ZhuangTai As String
@@ -154,7 +154,7 @@ Partial Public Class Form2
     ''' Same inverted flag as T30: checked saves "0" to q31.
     ''' </summary>
     Private Sub T31_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles T31.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
             Dim strSQL, ZhuangTai As String
@@ -177,7 +177,7 @@ Partial Public Class Form2
     ''' Stored exactly as typed; unlike T33, there is no numeric check.
     ''' </summary>
     Private Sub T32_TextChanged(sender As System.Object, e As System.EventArgs) Handles T32.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -194,7 +194,7 @@ Partial Public Class Form2
     ''' Per-keystroke normalisation of T33 into qnbase.q33.
     ''' </summary>
     Private Sub T33_TextChanged(sender As System.Object, e As System.EventArgs) Handles T33.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -235,7 +235,7 @@ Partial Public Class Form2
     ''' Same inverted flag as T30: checked saves "0" to q34.
     ''' </summary>
     Private Sub T34_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles T34.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
             Dim strSQL, ZhuangTai As String
@@ -258,7 +258,7 @@ Partial Public Class Form2
     ''' Stored exactly as typed into q35, with no numeric check.
     ''' </summary>
     Private Sub T35_TextChanged(sender As System.Object, e As System.EventArgs) Handles T35.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -276,7 +276,7 @@ Partial Public Class Form2
     ''' sits inside the flag check, so T37's starting Enabled state is not set here.
     ''' </summary>
     Private Sub T36_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles T36.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
             Dim strSQL, ZhuangTai As String
@@ -302,7 +302,7 @@ Partial Public Class Form2
     ''' "8".
     ''' </summary>
     Private Sub T37_TextChanged(sender As System.Object, e As System.EventArgs) Handles T37.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -336,7 +336,7 @@ Partial Public Class Form2
     ''' becomes "". A lone "-" typed first is cleared, and "12." is cut back to "12" while typing.
     ''' </summary>
     Private Sub T38_TextChanged(sender As System.Object, e As System.EventArgs) Handles T38.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -365,7 +365,7 @@ Partial Public Class Form2
     ''' Same rules as T38, for q39.
     ''' </summary>
     Private Sub T39_TextChanged(sender As System.Object, e As System.EventArgs) Handles T39.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -391,7 +391,7 @@ Partial Public Class Form2
     ''' Same rules as T38, for q40.
     ''' </summary>
     Private Sub T40_TextChanged(sender As System.Object, e As System.EventArgs) Handles T40.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -417,7 +417,7 @@ Partial Public Class Form2
     ''' Same rules as T38, for q41.
     ''' </summary>
     Private Sub T41_TextChanged(sender As System.Object, e As System.EventArgs) Handles T41.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -443,7 +443,7 @@ Partial Public Class Form2
     ''' Same rules as T38, for q42.
     ''' </summary>
     Private Sub T42_TextChanged(sender As System.Object, e As System.EventArgs) Handles T42.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -469,7 +469,7 @@ Partial Public Class Form2
     ''' Same rules as T38, for q43.
     ''' </summary>
     Private Sub T43_TextChanged(sender As System.Object, e As System.EventArgs) Handles T43.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -495,7 +495,7 @@ Partial Public Class Form2
     ''' Row 5's q11 flag, inverted like T30: checked saves "0".
     ''' </summary>
     Private Sub SR5_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles SR5.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As System.Data.OleDb.OleDbConnection
             Dim strSQL, ZhuangTai As String
@@ -518,7 +518,7 @@ Partial Public Class Form2
     ''' Same as SR2a, for row 5.
     ''' </summary>
     Private Sub SR5a_TextChanged(sender As System.Object, e As System.EventArgs) Handles SR5a.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -536,7 +536,7 @@ Partial Public Class Form2
     ''' held in a String, so q9 of row 5 receives the text "5" in the fallback case.
     ''' </summary>
     Private Sub SR5b_TextChanged(sender As System.Object, e As System.EventArgs) Handles SR5b.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -565,7 +565,7 @@ Partial Public Class Form2
     ''' Same as SR1c, for row 5.
     ''' </summary>
     Private Sub SR5c_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SR5c.SelectedIndexChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()
@@ -582,7 +582,7 @@ Partial Public Class Form2
     ''' Stored exactly as typed into q44, with no numeric check.
     ''' </summary>
     Private Sub T44_TextChanged(sender As System.Object, e As System.EventArgs) Handles T44.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim cmd As System.Data.OleDb.OleDbCommand
             Dim cn As New System.Data.OleDb.OleDbConnection
             cn.ConnectionString = DB_CnStr()

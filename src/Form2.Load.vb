@@ -5,7 +5,7 @@ Partial Public Class Form2
 
     ''' <summary>
     ''' 打开设置界面：各控件显示 qnbase 第1行（Q0=1）的设置，再读输入项、打印设置和奖项。
-    ''' 读入时 isFirstPostBack 为 False，各控件的保存不动；ShowJX 最后把它设为 True。
+    ''' 读入时 isLoaded 为 False，各控件的保存不动；ShowJX 最后把它设为 True。
     ''' </summary>
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         SoundPlayer = New System.Media.SoundPlayer

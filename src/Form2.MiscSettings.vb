@@ -9,10 +9,10 @@ Partial Public Class Form2
 
     ''' <summary>
     ''' Runs on every change, so each keystroke opens a connection and updates row 1 of qnbase.
-    ''' Nothing is stored while isFirstPostBack is False.
+    ''' Nothing is stored while isLoaded is False.
     ''' </summary>
     Private Sub T101_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T101.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -47,7 +47,7 @@ Partial Public Class Form2
     ''' Follows the same rules as T101 and stores the value in q102.
     ''' </summary>
     Private Sub T102_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T102.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -75,7 +75,7 @@ Partial Public Class Form2
     ''' The combo's displayed text, not its index, is stored in q98.
     ''' </summary>
     Private Sub T98_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T98.SelectedIndexChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -92,7 +92,7 @@ Partial Public Class Form2
     ''' Follows the same rule as T98, for q103.
     ''' </summary>
     Private Sub T103_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T103.SelectedIndexChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -152,7 +152,7 @@ Partial Public Class Form2
     ''' and q128 follow the same mapping.
     ''' </summary>
     Private Sub T104_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T104.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T104.Checked = True Then
                 ZhuangTai = "0"
@@ -172,7 +172,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T105_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T105.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T105.Checked = True Then
                 ZhuangTai = "0"
@@ -191,7 +191,7 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub T106_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T106.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T106.Checked = True Then
                 ZhuangTai = "0"
@@ -214,7 +214,7 @@ Partial Public Class Form2
     ''' Unlike the neighbouring boxes, T107a stores "1" when checked and "0" when unchecked.
     ''' </summary>
     Private Sub T107a_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T107a.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T107a.Checked = True Then
                 ZhuangTai = "1"
@@ -235,7 +235,7 @@ Partial Public Class Form2
 
 
     Private Sub T121_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T121.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T121.Checked = True Then
                 ZhuangTai = "0"
@@ -306,7 +306,7 @@ Partial Public Class Form2
     ''' the same way.
     ''' </summary>
     Private Sub T123_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T123.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -330,7 +330,7 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub T124_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T124.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -354,7 +354,7 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub T125_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T125.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -378,7 +378,7 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub T126_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T126.TextChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim connection As New OleDbConnection
             connection.ConnectionString = DB_CnStr()
             connection.Open()
@@ -446,13 +446,13 @@ Partial Public Class Form2
         ' Disposing a row's control frees its window handle and takes it out of Panel1.
         Do While Panel1.Controls.Count > 0 : Panel1.Controls(0).Dispose() : Loop
         Panel1.Controls.Clear()
-        ReStar()
+        ReStart()
         ShowJX()
     End Sub
     ''' <summary>
     ''' There is no WHERE clause, so every jiangxiang row gets q5 set to its own q4.
     ''' </summary>
-    Sub ReStar()
+    Sub ReStart()
         Dim connection As New OleDbConnection
         connection.ConnectionString = DB_CnStr()
         connection.Open()
@@ -464,7 +464,7 @@ Partial Public Class Form2
         connection = Nothing
     End Sub
     Private Sub T127_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T127.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T127.Checked = True Then
                 ZhuangTai = "0"
@@ -484,7 +484,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T128_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T128.CheckedChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim ZhuangTai As String
             If T128.Checked = True Then
                 ZhuangTai = "0"
@@ -547,7 +547,7 @@ Partial Public Class Form2
     ''' stores "1".
     ''' </summary>
     Private Sub T138_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T138.ValueChanged
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             If T138.Value <= 0 Then
                 T138.Value = 1
             End If

@@ -9,8 +9,8 @@ Partial Public Class Form2
 
     Private Sub JX8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ' Saves only while isFirstPostBack is True; while False, text changes are ignored.
-        If isFirstPostBack = True Then
+        ' Saves only while isLoaded is True; while False, text changes are ignored.
+        If isLoaded = True Then
 
             ' The control name must hold the prize key after its first underscore; a name without
             ' one makes arrAction(1) throw.

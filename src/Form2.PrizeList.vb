@@ -10,7 +10,7 @@ Partial Public Class Form2
     ''' must never contain "_" itself.
     ''' </summary>
     Sub ShowJX()
-        isFirstPostBack = False
+        isLoaded = False
         ShowJXGLbool = False
 
         Dim i% = 0
@@ -99,7 +99,7 @@ Partial Public Class Form2
             End If
             txt5.Width = "40"
             ' In any mode other than 按概率出奖, txt4 is disabled and copies txt5. That assignment runs
-            ' after the TextChanged handler is attached, so it fires while isFirstPostBack is
+            ' after the TextChanged handler is attached, so it fires while isLoaded is
             ' False.
             If T16.Text = "按概率出奖" Then
                 txt4.BackColor = Color.PaleTurquoise
@@ -188,7 +188,7 @@ Partial Public Class Form2
         Call KuaiJieJian()
 
         ShowJXGLbool = True
-        isFirstPostBack = True
+        isLoaded = True
     End Sub
 
     ''' <summary>
@@ -325,7 +325,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T2.SelectedIndexChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -408,7 +408,7 @@ Partial Public Class Form2
 
 
     Private Sub T4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T4.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -440,7 +440,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T5.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -468,7 +468,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T6.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -495,7 +495,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T7.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -522,7 +522,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T9_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T9.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -550,7 +550,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T10_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T10.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -577,7 +577,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T11_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T11.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -604,7 +604,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T12_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T12.TextChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim conn As OleDbConnection = New OleDbConnection()
             conn.ConnectionString = DB_CnStr()
             conn.Open()
@@ -631,7 +631,7 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T13.CheckedChanged
-        If isFirstPostBack Then
+        If isLoaded Then
             Dim Q13value As String
             ' The stored value is the inverse of Checked: checked saves "0" and disables T42 and
             ' T43, unchecked saves "1" and enables them.

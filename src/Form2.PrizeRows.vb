@@ -38,9 +38,9 @@ Partial Public Class Form2
         KuaiJieJianShow()
     End Sub
     Private Sub JX2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Edits are saved only while isFirstPostBack is True. This keeps values loaded into the
+        ' Edits are saved only while isLoaded is True. This keeps values loaded into the
         ' boxes from being written straight back.
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             ' Box names have the form "JX2_<Q0>", so str(1) is the Q0 key of the row to update.
             Dim str() As Object = Split(sender.name, "_")
             Dim num As Integer
@@ -148,7 +148,7 @@ Partial Public Class Form2
         End Try
     End Sub
     Private Sub JX4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim str() As Object = Split(sender.name, "_")
             Dim num As Integer
             Dim cmd As OleDbCommand
@@ -181,7 +181,7 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub JX5_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim str() As Object = Split(sender.name, "_")
             Dim num As Integer
             Dim cmd As OleDbCommand
@@ -268,7 +268,7 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub JX6_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If isFirstPostBack = True Then
+        If isLoaded = True Then
             Dim str() As Object = Split(sender.name, "_")
             Dim cmd As OleDbCommand
             Dim conn1 As New OleDbConnection

@@ -6,7 +6,7 @@ Partial Public Class Form2
 
 #Region "74-99"
     Private Sub T76_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T76.CheckedChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
@@ -30,7 +30,7 @@ Partial Public Class Form2
         mycn = Nothing
     End Sub
     Private Sub T78_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T78.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -65,7 +65,7 @@ Partial Public Class Form2
     ''' This uses the same normalization and storage as T78_TextChanged, in column q79.
     ''' </summary>
     Private Sub T79_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T79.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -92,7 +92,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q80.
     ''' </summary>
     Private Sub T80_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T80.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -119,7 +119,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q81.
     ''' </summary>
     Private Sub T81_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T81.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -146,7 +146,7 @@ Partial Public Class Form2
     ''' This stores "0" when checked and "1" when not, in q82.
     ''' </summary>
     Private Sub T82_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T82.CheckedChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
@@ -259,7 +259,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q84.
     ''' </summary>
     Private Sub T84_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T84.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -286,7 +286,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q85.
     ''' </summary>
     Private Sub T85_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T85.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -313,7 +313,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q86.
     ''' </summary>
     Private Sub T86_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T86.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -340,7 +340,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q87.
     ''' </summary>
     Private Sub T87_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T87.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -367,7 +367,7 @@ Partial Public Class Form2
     ''' This stores "0" when checked and "1" when not, in q88.
     ''' </summary>
     Private Sub T88_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T88.CheckedChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
@@ -387,7 +387,7 @@ Partial Public Class Form2
         mycn = Nothing
     End Sub
     Private Sub T89_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T89.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -525,7 +525,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q91.
     ''' </summary>
     Private Sub T91_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T91.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -552,7 +552,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q92.
     ''' </summary>
     Private Sub T92_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T92.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -579,7 +579,7 @@ Partial Public Class Form2
     ''' This stores "0" when checked and "1" when not, in q93.
     ''' </summary>
     Private Sub T93_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T93.CheckedChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
@@ -602,7 +602,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q95.
     ''' </summary>
     Private Sub T95_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T95.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -629,7 +629,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q96.
     ''' </summary>
     Private Sub T96_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T96.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -656,7 +656,7 @@ Partial Public Class Form2
     ''' This stores "0" when checked and "1" when not, in q97.
     ''' </summary>
     Private Sub T97_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T97.CheckedChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As OleDbConnection
         Dim mycmd As OleDbCommand
@@ -679,7 +679,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q99.
     ''' </summary>
     Private Sub T99_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T99.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand
@@ -706,7 +706,7 @@ Partial Public Class Form2
     ''' This works the same as T78_TextChanged, in column q100.
     ''' </summary>
     Private Sub T100_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T100.TextChanged
-        If isFirstPostBack = False Then Exit Sub
+        If isLoaded = False Then Exit Sub
         Dim mysql As String
         Dim mycn As New OleDbConnection
         Dim mycmd As OleDbCommand

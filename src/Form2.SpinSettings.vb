@@ -12,9 +12,9 @@ Partial Public Class Form2
 	'下面是抽奖运行方式设置
 
 	Private Sub T14_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T14.TextChanged
-		' The value is saved only while isFirstPostBack is True. Setting the control while it is
+		' The value is saved only while isLoaded is True. Setting the control while it is
 		' False changes nothing in the database.
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
@@ -52,7 +52,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T15_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T15.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open()
@@ -82,7 +82,7 @@ Partial Public Class Form2
 
 
 	Private Sub T16_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T16.SelectedIndexChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -278,7 +278,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T20_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T20.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -294,7 +294,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T23_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T23.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -323,7 +323,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T24_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T24.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -349,7 +349,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T25_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T25.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -422,7 +422,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T28_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T28.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -448,7 +448,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T29_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T29.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -474,7 +474,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T22_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles T22.CheckedChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim ZhuangTai As String
 			' A ticked box is stored as "0" and an unticked one as "1". Readers of q22, q27 and
 			' shuru.q11 must keep this inverted meaning.
@@ -497,7 +497,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub T27_CheckedChanged(sender As Object, e As EventArgs) Handles T27.CheckedChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim ZhuangTai As String
 			If T27.Checked Then
 				ZhuangTai = "0"
@@ -519,7 +519,7 @@ Partial Public Class Form2
 
 
 	Private Sub SR1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR1.CheckedChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim ZhuangTai As String
 			If SR1.Checked Then
 				ZhuangTai = "0"
@@ -541,7 +541,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR2.CheckedChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim ZhuangTai As String
 			If SR2.Checked Then
 				ZhuangTai = "0"
@@ -562,7 +562,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR3.CheckedChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim ZhuangTai As String
 			If SR3.Checked Then
 				ZhuangTai = "0"
@@ -583,7 +583,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR4_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR4.CheckedChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim ZhuangTai As String
 			If SR4.Checked Then
 				ZhuangTai = "0"
@@ -604,7 +604,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR1b_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR1b.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -635,7 +635,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR2b_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR2b.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -665,7 +665,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR3b_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR3b.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -696,7 +696,7 @@ Partial Public Class Form2
 
 
 	Private Sub SR4b_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR4b.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开
@@ -726,7 +726,7 @@ Partial Public Class Form2
 	End Sub
 
 	Private Sub SR1a_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SR1a.TextChanged
-		If isFirstPostBack Then
+		If isLoaded Then
 			Dim Cn As New OleDbConnection '安排好连接串
 			Cn.ConnectionString = DB_CnStr()
 			Cn.Open() '打开

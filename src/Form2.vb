@@ -100,7 +100,7 @@ Partial Public Class Form2
     ''' </summary>
     Const Int_SmallSize = 2560
 
-    Dim isFirstPostBack As Boolean  '第一次窗体激活
+    Dim isLoaded As Boolean  '第一次窗体激活
     Const Int_SmallSize1 = 500
     Dim ShowJXGLbool As Boolean
     ''' <summary>
