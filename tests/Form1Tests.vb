@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 全能转盘抽奖
 
 ''' <summary>主界面: trial start, registration, logins, password change, window and links.</summary>

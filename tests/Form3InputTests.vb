@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 全能转盘抽奖
 
 ''' <summary>互动设置: the draw screen asks for the participant's details before a draw.</summary>

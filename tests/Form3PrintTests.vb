@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 全能转盘抽奖
 
 ''' <summary>打印设置: a ticket prints on the default printer (CUPS's PDF printer here) after each win.</summary>

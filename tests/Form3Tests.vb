@@ -65,7 +65,7 @@ Public Class Form3Tests
     <Theory>
     <InlineData("1", -1)>
     <InlineData("0", 1)>
-    Public Sub Enter_spins_stops_on_the_prize_angle_and_records_the_draw(ByVal q107 As String, ByVal sense As Integer)
+    Public Sub The_draw_button_spins_stops_on_the_prize_angle_and_records_the_draw(ByVal q107 As String, ByVal sense As Integer)
         ' A wheel and a pointer with a red mark at the top; the turning one is drawn at the prize's angle.
         Dim mark As New Bitmap(100, 100)
         Using g = Graphics.FromImage(mark)

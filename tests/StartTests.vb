@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 全能转盘抽奖
 
 ''' <summary>The draw screen as the main window opens it: 启动抽奖 and the auto start.</summary>

@@ -41,8 +41,8 @@ Module Ui
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.Modal AndAlso f.Visible AndAlso seen.Add(f) Then
-                                       Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       shown.Add(If(msg Is Nothing, f.Text, CStr(msg.GetValue(f))))
+                                       Dim textField = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       shown.Add(If(textField Is Nothing, f.Text, CStr(textField.GetValue(f))))
                                        If answer Is Nothing Then f.Close() Else f.BeginInvoke(answer, f)
                                    End If
                                Next
