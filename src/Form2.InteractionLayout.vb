@@ -10,7 +10,7 @@ Imports System.Object
 Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
-#Region "31_36"
+#Region "54-75"
 
     ''' <summary>
     ''' Keeps T54 a whole number or empty and saves it to q54 on each change.

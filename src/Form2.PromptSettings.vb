@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 Partial Public Class Form2
     Inherits System.Windows.Forms.Form
 
-#Region "74-99"
+#Region "76-100"
     Private Sub T76_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T76.CheckedChanged
         If isLoaded = False Then Exit Sub
         Dim mysql As String
