@@ -79,7 +79,7 @@ Public Class Form5
         objWk = Nothing : xCc = Nothing
         Return True
     End Function
-    Function daochu2007(ByVal x As DataGridView) As Boolean
+    Function daochuCsv(ByVal x As DataGridView) As Boolean
         SaveFileDialog1.Filter = " 电子表格Excel files(*.csv)|*.csv"
         SaveFileDialog1.FilterIndex = 2
         SaveFileDialog1.RestoreDirectory = True
@@ -150,7 +150,7 @@ Public Class Form5
 
 
         Try
-            daochu2007(DataGridView1)
+            daochuCsv(DataGridView1)
 
         Catch ex As Exception
             MsgBox("导出错误，请联系官网解决。www.wheel-app.example")
