@@ -98,16 +98,16 @@ Partial Public Class Form2
     End Sub
     Private Sub JX1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Cons As Data.OleDb.OleDbConnection, Cmds As Data.OleDb.OleDbCommand
-        Dim TexA() As Object
+        Dim str() As Object
 
-        ' The control name must hold the row's q0 key after its first "_". Without one, TexA(1)
+        ' The control name must hold the row's q0 key after its first "_". Without one, str(1)
         ' throws.
-        TexA = Split(sender.name, "_")
+        str = Split(sender.name, "_")
         Cons = New Data.OleDb.OleDbConnection
         Cons.ConnectionString = DB_CnStr()
         Cons.Open()
-        Dim TexB As String = "update jiangxiang set [q1]=? where [q0]=" & TexA(1) & ""
-        Cmds = New Data.OleDb.OleDbCommand(TexB, Cons)
+        Dim sql As String = "update jiangxiang set [q1]=? where [q0]=" & str(1) & ""
+        Cmds = New Data.OleDb.OleDbCommand(sql, Cons)
         ' OLE DB binds "?" by position, so this single value fills [q1]. This runs on every text
         ' change, so each keystroke writes to the database.
         Cmds.Parameters.AddWithValue("?", CStr(sender.text))

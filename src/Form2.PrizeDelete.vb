@@ -19,7 +19,7 @@ Partial Public Class Form2
 
             Dim Conn As OleDbConnection
             Dim cmd As OleDbCommand
-            Dim c1 As String
+            Dim sql As String
 
             Conn = New OleDbConnection()
             Conn.ConnectionString = DB_CnStr()
@@ -40,9 +40,9 @@ Partial Public Class Form2
                 End If
             End If
 
-            c1 = "update jiangxiang set [q8]=? where [q0]=?"
+            sql = "update jiangxiang set [q8]=? where [q0]=?"
 
-            cmd = New OleDbCommand(c1, Conn)
+            cmd = New OleDbCommand(sql, Conn)
             ' OLE DB binds parameters by position, so add them in placeholder order.
             cmd.Parameters.AddWithValue("?", N)
             cmd.Parameters.AddWithValue("?", arrAction(1))
@@ -62,13 +62,13 @@ Partial Public Class Form2
 
         Dim Conn As OleDbConnection
         Dim cmd As OleDbCommand
-        Dim c1 As String
+        Dim sql As String
         Conn = New OleDbConnection()
         Conn.ConnectionString = DB_CnStr()
 
         Conn.Open()
-        c1 = "delete * from jiangxiang where [q0]=?"
-        cmd = New OleDbCommand(c1, Conn)
+        sql = "delete * from jiangxiang where [q0]=?"
+        cmd = New OleDbCommand(sql, Conn)
         cmd.Parameters.AddWithValue("?", arrAction(1))
         cmd.ExecuteNonQuery()
 
